@@ -259,4 +259,50 @@ Partial Public Class ACFM
 
     End Function
 
+    ''' <summary>
+    ''' Writes request files for the confirmation terminal into OQS_LUT_REQ as
+    ''' <kind>siquc01req_<20-character id>.XML; the answer comes back under the same id. HO1SYU holds
+    ''' one letter a request: "H" the qualification (OQS), "T" the checkup (TKK) and "Y" the medication
+    ''' (YZK) documents for the months DEY00 to DEY01. "初期" always uses the id 20000000000000000000.
+    ''' Returns "0 成功" or "1 失敗".
+    ''' </summary>
+    Public Function XML_FIL_SAVE(ByVal STAIL As String, ByVal TYP As Integer, ByVal CDKGO_0 As String, ByVal CDKGO_1 As String, ByVal CDKGO_2 As String, ByVal BNCDL_0 As String, ByVal BASDEY As String, ByVal CONSFLG As String, ByVal HO1SYU As String, ByVal DEY00 As String, ByVal DEY01 As String) As String
+        Dim REQ_ID As String = "20000000000000000000"
+        If STAIL <> "初期" Then
+            REQ_ID = Microsoft.VisualBasic.Left(Now.ToString("yyyyMMddHHmmssfff"), 16) & "0100"
+        End If
+        Dim KINDS() As String = {"H|OQS", "T|TKK", "Y|YZK"}
+        Try
+            For Each KIND As String In KINDS
+                If InStr(HO1SYU, Microsoft.VisualBasic.Left(KIND, 1)) = 0 Then Continue For
+                Dim XSET As New XmlWriterSettings With {.Indent = True, .Encoding = New System.Text.UTF8Encoding(False)}
+                Using XWR As XmlWriter = XmlWriter.Create(OQS_LUT_REQ & Mid(KIND, 3) & "siquc01req_" & REQ_ID & ".XML", XSET)
+                    XWR.WriteStartElement("XmlMsg")
+                    XWR.WriteStartElement("MessageHeader")
+                    XWR.WriteElementString("ProcessExecutionTime", Now.ToString("yyyyMMddHHmmss"))
+                    XWR.WriteElementString("QualificationConfirmationDate", Now.ToString("yyyyMMdd"))
+                    XWR.WriteElementString("ReferenceClassification", If(STAIL = "マイナンバー", "1", "2"))
+                    XWR.WriteElementString("CharacterCodeIdentifier", "0")
+                    XWR.WriteEndElement()
+                    XWR.WriteStartElement("MessageBody")
+                    XWR.WriteElementString("InsurerNumber", CDKGO_0)
+                    XWR.WriteElementString("InsuredCardSymbol", CDKGO_1)
+                    XWR.WriteElementString("InsuredIdentificationNumber", CDKGO_2)
+                    XWR.WriteElementString("InsuredBranchNumber", BNCDL_0)
+                    XWR.WriteElementString("Birthdate", Replace(BASDEY, "/", ""))
+                    XWR.WriteElementString("LimitApplicationCertificateRelatedConsFlg", CONSFLG)
+                    If Mid(KIND, 3) <> "OQS" Then
+                        XWR.WriteElementString("StartDate", Replace(DEY00, "/", ""))
+                        XWR.WriteElementString("EndDate", Replace(DEY01, "/", ""))
+                    End If
+                    XWR.WriteEndElement()
+                    XWR.WriteEndElement()
+                End Using
+            Next
+            Return "0 成功"
+        Catch ex As Exception
+            Return "1 失敗"
+        End Try
+    End Function
+
 End Class

@@ -168,7 +168,7 @@ Public Class PASSWORD
             Dim CNT As Integer
             If IO.Directory.Exists(START.INTEQ_DB_PATH) Then
                 For Each FRM As String In System.IO.Directory.GetFiles(START.INTEQ_DB_PATH, "*.MDF", IO.SearchOption.TopDirectoryOnly)
-                    FLS = Right(FRM, Len(FRM) - Len(START.INTEQ_DB_PATH))
+                    FLS = Microsoft.VisualBasic.Right(FRM, Len(FRM) - Len(START.INTEQ_DB_PATH))
                     If UCase(FLS) Like UCase("MEDServerLstH*.mdf") Or UCase(FLS) Like UCase("NextDrCloudLstH*.mdf") Then
                         SVMEI(CNT) = FLS
                         CNT = CNT + 1

@@ -85,13 +85,13 @@ Public Class POPFM
 
         ' Each entry is "yyyy/MM/dd HH:mm:ss|path"; the fixed-width stamp lets FXLST's Sorted
         ' order merge both folders oldest first.
-        For Each strFile As String In Directory.GetFiles(OQS_LUT_KAO, "OQSsiquc01res-*.xml", SearchOption.TopDirectoryOnly)
+        For Each strFile As String In Directory.GetFiles(OQS_LUT_KAO, "OQSsiquc01res-*.XML", SearchOption.TopDirectoryOnly)
             Dim refDate As DateTime = File.GetLastWriteTime(strFile)
             SBUF = refDate.ToString("yyyy/MM/dd HH:mm:ss")
             FXLST.Items.Add(SBUF & "|" & strFile)
         Next
 
-        For Each strFile As String In Directory.GetFiles(OQS_LUT_RES, "OQSsiquc01res-*.xml", SearchOption.TopDirectoryOnly)
+        For Each strFile As String In Directory.GetFiles(OQS_LUT_RES, "OQSsiquc01res-*.XML", SearchOption.TopDirectoryOnly)
             Dim refDate As DateTime = File.GetLastWriteTime(strFile)
             SBUF = refDate.ToString("yyyy/MM/dd HH:mm:ss")
             FXLST.Items.Add(SBUF & "|" & strFile)
@@ -113,8 +113,8 @@ Public Class POPFM
             FBUF = Microsoft.VisualBasic.Right(KARIMOJI, Len(KARIMOJI) - 20)
             SBUF = Microsoft.VisualBasic.Left(KARIMOJI, 19)
 
-            ' Takes the text after the last "-", drops ".xml", then cuts at the first "_", e.g.
-            ' "res-ABC_2.xml" gives "ABC".
+            ' Takes the text after the last "-", drops ".XML", then cuts at the first "_", e.g.
+            ' "res-ABC_2.XML" gives "ABC".
             LFKAS = InStrRev(FBUF, "-")
             TBUF = Microsoft.VisualBasic.Right(FBUF, Len(FBUF) - LFKAS)
             TBUF = Microsoft.VisualBasic.Left(TBUF, Len(TBUF) - 4)
