@@ -68,12 +68,12 @@ Public Class POPFM
 
         TOKUVEW.GridLines = True
 
-        ' Before the first close these are zero; the form's MinimumSize raises a zero size to
-        ' 240x400.
+        ' Before the first close these are zero; a zero size is raised to MinimumSize (240x400)
+        ' here, since Mono does not raise it and the anchored list would get a negative size.
         Me.Left = ME_LEF
         Me.Top = ME_TOP
-        Me.Width = ME_YOKO
-        Me.Height = ME_TATE
+        Me.Width = Math.Max(ME_YOKO, MinimumSize.Width)
+        Me.Height = Math.Max(ME_TATE, MinimumSize.Height)
 
         '------------------------------------------------------------------------------
         '   ＸＭＬを一覧表示

@@ -1,0 +1,40 @@
+''' <summary>J1 and J3 through the built exe, as the start command runs it.</summary>
+Public Class StartTests
+
+    Private Const SQL As String = "SQL=Data Source=localhost,1|User ID=sa|Password=sa|Encrypt=False|Pooling=False|AttachDbFilename=;"
+
+    <Fact>
+    Public Sub WithoutTheIniTheProgramEndsAtOnce()
+        Dim APP = NewApp(NewWork(), False)
+        Dim P = RunApp(APP, SQL)
+        Assert.True(P.WaitForExit(20000))
+    End Sub
+
+    <Fact>
+    Public Sub StartsToTheToolbarAndKeepsItsPlaceAcrossEndAndRestart()
+        Dim W = NewWork()
+        Dim APP = NewApp(W, True)
+        StartHost()
+        Dim P = RunApp(APP, SQL)
+        Try
+            Assert.True(WaitFor(Function() File.Exists(Path.Combine(W, "REQ", "OQSsiquc01req_20000000000000000000.XML")), 30))
+            ' 終了 saves the position and settings in the per-PC INI and ends.
+            XClick(XWindow("終了"))
+            Assert.True(P.WaitForExit(20000))
+            Dim INI = Path.Combine(APP, "OQS_Shikaku_" & Environment.MachineName & ".INI")
+            Dim LINES = File.ReadAllLines(INI)
+            Assert.Equal("SVWEBAPI Version 2.00", LINES(0).Trim(ChrW(&HFEFF)))
+            Assert.Equal("3", LINES(2))
+            ' The next start reads the position back.
+            LINES(5) = "100" : LINES(6) = "200"
+            File.WriteAllLines(INI, LINES)
+            P = RunApp(APP, SQL)
+            Dim WID = XWindow("ＳＨＩＫＡＫＵ*")
+            Assert.NotEqual("", WID)
+            Assert.Equal("100,200", XPosition(WID))
+        Finally
+            If Not P.HasExited Then P.Kill()
+        End Try
+    End Sub
+
+End Class
