@@ -1,0 +1,1 @@
+-- The host's other database that the login dialog checks is attached (no tables are read).
