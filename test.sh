@@ -4,10 +4,11 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/SVWEBAPI.Tests.vbproj -v q -nologo
+dotnet build stubs/sqlserver/SqlServerStub.vbproj -v q -nologo
 export LANG=ja_JP.UTF-8 MONO_IOMAP=all
 RUNNER=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 set +e
-mono "$RUNNER" tests/bin/Debug/SVWEBAPI.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml 2>&1 | grep -v '^\s*at \|^X11 Error\|^  \(Error\|Request\|Resource ID\|Serial\|Hwnd\|Control\):'
+timeout 1200 mono "$RUNNER" tests/bin/Debug/SVWEBAPI.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml 2>&1 | grep -v '^\s*at \|^X11 Error\|^  \(Error\|Request\|Resource ID\|Serial\|Hwnd\|Control\):'
 RC=${PIPESTATUS[0]}
 set -e
 python3 - <<'PY'

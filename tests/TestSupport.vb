@@ -21,6 +21,8 @@ Friend Module TestSupport
         START.LUT_PATH = AppDir & "\"
         START.INI_FREE_LAN = "OQS_Shikaku_TEST.INI"
         START.COM_LINE = ""
+        START.PCNAME = Environment.MachineName
+        START.PC_KATA = "子"
         SV_WEBAPI.TOPFM.XML_NAME = ""
         Return W
     End Function
@@ -85,6 +87,66 @@ Friend Module TestSupport
     Public Sub CloseIt(ByVal F As Form, Optional ByVal RESULT As DialogResult = DialogResult.Cancel)
         F.DialogResult = RESULT
     End Sub
+
+    Private SQLSTUB As Process
+
+    ''' <summary>
+    ''' Starts stubs/sqlserver (a fresh copy of its seed database) on a free port and points the program's
+    ''' connections at it, as START.Main does with a SQL= argument. Returns the port.
+    ''' </summary>
+    Public Function StartSql() As Integer
+        If SQLSTUB IsNot Nothing AndAlso Not SQLSTUB.HasExited Then SQLSTUB.Kill() : SQLSTUB.WaitForExit()
+        Dim L As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        L.Start()
+        Dim PORT = CType(L.LocalEndpoint, Net.IPEndPoint).Port
+        L.Stop()
+        Dim DLL = Path.Combine(RepoDir, "stubs", "sqlserver", "bin", "Debug", "net10.0", "SqlServerStub.dll")
+        SQLSTUB = Process.Start(New ProcessStartInfo("dotnet", DLL & " --port " & PORT & " --data " & Path.Combine(Path.GetTempPath(), "oqssql" & PORT)) With {.UseShellExecute = False})
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not SQLSTUB.HasExited Then SQLSTUB.Kill()
+        Dim T As Date = Now.AddSeconds(30)
+        Do
+            Try
+                Using C As New Net.Sockets.TcpClient("127.0.0.1", PORT)
+                End Using
+                Exit Do
+            Catch ex As Net.Sockets.SocketException
+                If Now > T Then Throw
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
+        START.SQL_Server = "Data Source=localhost," & PORT & ";User ID=sa;Password=sa;Encrypt=False;Pooling=False;AttachDbFilename="
+        START.MOTOAC.ConnectionString = START.SQL_Server & START.SERVER_DB_PATH & START.FIL_MAIN
+        START.UBINAC.ConnectionString = START.SQL_Server & START.SERVER_DB_PATH & START.FIL_UBIN
+        Return PORT
+    End Function
+
+    ''' <summary>The first column of each row a query on the host's main database gives, as text.</summary>
+    Public Function Sql(ByVal QUERY As String) As List(Of String)
+        Dim L As New List(Of String)
+        Using C As New Data.SqlClient.SqlConnection(START.SQL_Server & START.SERVER_DB_PATH & START.FIL_MAIN)
+            C.Open()
+            Using R = New Data.SqlClient.SqlCommand(QUERY, C).ExecuteReader()
+                While R.Read()
+                    L.Add(If(TypeOf R(0) Is Byte(), BitConverter.ToString(CType(R(0), Byte())), R(0).ToString()))
+                End While
+            End Using
+        End Using
+        Return L
+    End Function
+
+    ''' <summary>Copies examples/NAME into RES as the terminal's result file with the given 20-character ID.</summary>
+    Public Function PutResult(ByVal W As String, ByVal NAME As String, ByVal ID As String, Optional ByVal FROMTEXT As String = Nothing, Optional ByVal TOTEXT As String = Nothing) As String
+        Dim F = Path.Combine(W, "RES", "OQSsiquc01res_" & ID & ".XML")
+        Dim X = File.ReadAllText(Path.Combine(RepoDir, "examples", NAME))
+        If FROMTEXT IsNot Nothing Then X = X.Replace(FROMTEXT, TOTEXT)
+        File.WriteAllText(F, X)
+        Return F
+    End Function
+
+    ''' <summary>Polls once through the toolbar's 更新 and hands each window that opens to HANDLE.</summary>
+    Public Function Poll(ByVal HANDLE As Action(Of Form)) As List(Of Form)
+        Return Answer(Sub() Forms.TOPFM.Button1.PerformClick(), HANDLE)
+    End Function
 
     ''' <summary>A copy of the built program in a new folder, with OQS_Shikaku.INI for this PC when INI.</summary>
     Public Function NewApp(ByVal W As String, ByVal INI As Boolean) As String

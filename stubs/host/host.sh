@@ -8,5 +8,5 @@ DIR=$(mktemp -d)
 cp "$(command -v sleep)" "$DIR/$NAME"
 "$DIR/$NAME" infinity &
 CHILD=$!
-trap 'kill $CHILD; wait $CHILD; rm -rf "$DIR"; exit 0' TERM INT
+trap 'kill $CHILD 2>/dev/null; wait $CHILD; rm -rf "$DIR"; exit 0' TERM INT
 wait $CHILD

@@ -305,10 +305,11 @@ Public Class Session
                 End While
             End Using
         End Using
-        ' Column types: the declared type, else the first value's.
+        ' Column types: the declared type, else the first value's, else nvarchar. (Without a row,
+        ' SQLite names an expression's type "BLOB": that is no declared type.)
         Dim TYPES As New List(Of Char)
         For I = 0 To NAMES.Count - 1
-            Dim D = DECL(I)
+            Dim D = If(DECL(I) = "BLOB", "", DECL(I))
             Dim FIRST = ROWS.Select(Function(X) X(I)).FirstOrDefault(Function(X) X IsNot Nothing AndAlso Not TypeOf X Is DBNull)
             Dim T As Char
             If D.Contains("INT") Then
