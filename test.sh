@@ -8,8 +8,10 @@ dotnet build stubs/sqlserver/SqlServerStub.vbproj -v q -nologo
 export LANG=ja_JP.UTF-8 MONO_IOMAP=all
 RUNNER=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 set +e
-timeout 1200 mono "$RUNNER" tests/bin/Debug/SVWEBAPI.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml 2>&1 | grep -v '^\s*at \|^X11 Error\|^  \(Error\|Request\|Resource ID\|Serial\|Hwnd\|Control\):'
-RC=${PIPESTATUS[0]}
+# Into a file, not a pipe: the stand-ins a test starts would hold a pipe open after a hang's timeout.
+timeout 1200 mono "$RUNNER" tests/bin/Debug/SVWEBAPI.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml > tests/bin/run.log 2>&1
+RC=$?
+grep -v '^\s*at \|^X11 Error\|^  \(Error\|Request\|Resource ID\|Serial\|Hwnd\|Control\):' tests/bin/run.log
 set -e
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
