@@ -29,7 +29,7 @@ Public Class ResultTests
                             SHOWN.AddRange({R.LB_NAME.Text, R.LB_FURI.Text, R.LB_HO0.Text, R.LB_BSDEY.Text})
                             R.KEY_END.PerformClick()
                         End Sub)
-            Assert.Single(SEEN)
+        Assert.Single(SEEN)
         Assert.Equal("高橋　次郎", SHOWN(0))
         Assert.Equal("タカハシ　ジロウ", SHOWN(1))
         Assert.Equal("01 13 001 2", SHOWN(2))

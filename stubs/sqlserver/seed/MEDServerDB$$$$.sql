@@ -1,1 +1,1 @@
--- The host's other database that the login dialog checks is attached (no tables are read).
+-- Seed for the SQL Server stand-in (stubs/sqlserver). The host's other database that the login dialog checks is attached (no tables are read).

@@ -1,4 +1,4 @@
--- The host's main database: the tables and columns the toolbar reads and writes, the key
+-- Seed for the SQL Server stand-in (stubs/sqlserver). The host's main database: the tables and columns the toolbar reads and writes, the key
 -- Record_Key (encrypted by both passwords the code opens it with) and a few people to try J5-J9.
 CREATE TABLE 名簿 (患者番号 INT PRIMARY KEY, 保険枚数 INT, カルテ番号 INT, 患者ＩＤ NVARCHAR(20), 氏名 NVARCHAR(40),
   フリガナ NVARCHAR(40), 生年月日 NVARCHAR(10), 性別 NVARCHAR(10), 郵便 VARBINARY(256), 住所１ VARBINARY(256),
