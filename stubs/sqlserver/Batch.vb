@@ -91,7 +91,7 @@ Public Class Session
         Return L
     End Function
 
-    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "OPEN", "CLOSE", "DECLARE", "SET", "CREATE", "ALTER", "DROP"}
+    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "OPEN", "CLOSE", "DECLARE", "SET", "CREATE", "ALTER"}
 
     ''' <summary>Splits a batch at semicolons and at each keyword that starts a statement (outside brackets).</summary>
     Public Shared Function Split(ByVal TOKS As List(Of Tok)) As List(Of List(Of Tok))
@@ -105,9 +105,8 @@ Public Class Session
                 Continue For
             End If
             If T.Kind = "I"c AndAlso DEPTH = 0 AndAlso CUR.Count > 0 AndAlso Starters.Contains(T.Up()) Then
-                Dim FIRST = CUR(0).Up()
-                Dim PART = (T.Up() = "SET" AndAlso FIRST = "UPDATE" AndAlso Not CUR.Any(Function(X) X.Kind = "I"c AndAlso X.Up() = "SET")) OrElse
-                           (T.Up() = "SELECT" AndAlso (FIRST = "INSERT" OrElse {"UNION", "ALL", "EXCEPT", "INTERSECT"}.Contains(CUR.Last().Up())))
+                ' UPDATE's own SET does not start a statement.
+                Dim PART = T.Up() = "SET" AndAlso CUR(0).Up() = "UPDATE" AndAlso Not CUR.Any(Function(X) X.Kind = "I"c AndAlso X.Up() = "SET")
                 If Not PART Then ALL.Add(CUR) : CUR = New List(Of Tok)
             End If
             If T.Kind = "O"c AndAlso T.Text = "(" Then DEPTH += 1
@@ -238,7 +237,6 @@ Public Class Session
             W.Done(DONE, 1, 0, 0)
             Return
         End If
-        If K0 = "CLOSE" AndAlso K1 = "ALL" Then Keys.CloseAll() : W.Done(DONE, 1, 0, 0) : Return
         If K0 = "DECLARE" Then
             Vars(ST(1).Text) = DBNull.Value
             W.Done(DONE, 1, 0, 0)

@@ -95,10 +95,6 @@ Public Class Keys
         If G IsNot Nothing Then OPENED.Remove(Convert.ToHexString(G))
     End Sub
 
-    Public Sub CloseAll()
-        OPENED.Clear()
-    End Sub
-
     ''' <summary>GUID (16) + IV (16) + ciphertext; NULL while the key is not open. Text is taken as nvarchar (UTF-16).</summary>
     Private Function Encrypt(ByVal G As Object, ByVal V As Object) As Object
         Dim GB = TryCast(G, Byte())

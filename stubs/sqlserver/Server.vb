@@ -1,8 +1,7 @@
 ' Stand-in for SQL Server (not the real one): a TDS server on loopback that hands the work to SQLite.
 ' Each served database is one SQLite file, made fresh at each start from seed/<name>.sql and chosen
 ' by the file name in the client's AttachDbFilename; SYS.DATABASES lists each as <dbpath><name>.mdf.
-' Usage: dotnet run --project stubs/sqlserver -- [--port 1433] [--data DIR] [--seed DIR]
-'        [--dbpath C:\MED_Server\Db\] [--login sa] [--password sa]
+' Usage: dotnet SqlServerStub.dll [--port 1433] [--data DIR] [--dbpath C:\MED_Server\Db\]; login sa/sa.
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
@@ -11,8 +10,8 @@ Module Server
 
     Private DATA As String
     Private DBPATH As String = "C:\MED_Server\Db\"
-    Private LOGIN_NAME As String = "sa"
-    Private LOGIN_PASS As String = "sa"
+    Private Const LOGIN_NAME As String = "sa"
+    Private Const LOGIN_PASS As String = "sa"
     Private SERVED As New List(Of String)
 
     Function Main(ByVal ARGS As String()) As Integer
@@ -23,10 +22,7 @@ Module Server
             Select Case ARGS(I)
                 Case "--port" : PORT = CInt(ARGS(I + 1))
                 Case "--data" : DATA = ARGS(I + 1)
-                Case "--seed" : SEED = ARGS(I + 1)
                 Case "--dbpath" : DBPATH = ARGS(I + 1)
-                Case "--login" : LOGIN_NAME = ARGS(I + 1)
-                Case "--password" : LOGIN_PASS = ARGS(I + 1)
             End Select
         Next
         ' A fresh data folder from the seed scripts, run through this server's own T-SQL.
@@ -37,7 +33,7 @@ Module Server
             Dim S As New Session(Path.Combine(DATA, NAME & ".db"), SERVED)
             Dim W As New TokenWriter()
             S.Run(File.ReadAllText(F), Nothing, W, False)
-            If W.B.ToArray().Contains(CByte(&HAA)) AndAlso ErrorIn(W) IsNot Nothing Then Console.Error.WriteLine(NAME & ": " & ErrorIn(W)) : Return 1
+            If ErrorIn(W) IsNot Nothing Then Console.Error.WriteLine(NAME & ": " & ErrorIn(W)) : Return 1
             S.Conn.Close()
             SERVED.Add(DBPATH & NAME & ".mdf")
         Next
@@ -123,12 +119,13 @@ Module Server
         Dim DBNAME = "master"
         If ATTACH <> "" Then
             Dim NAME = Path.GetFileNameWithoutExtension(ATTACH.Replace("\", "/"))
-            If Not SERVED.Any(Function(X) X.EndsWith("\" & NAME & ".mdf", StringComparison.OrdinalIgnoreCase)) Then
+            Dim MDF = SERVED.FirstOrDefault(Function(X) X.EndsWith("\" & NAME & ".mdf", StringComparison.OrdinalIgnoreCase))
+            If MDF Is Nothing Then
                 W.Error(5120, "Unable to open the physical file """ & ATTACH & """. Operating system error 2: ""2(The system cannot find the file specified.)"".")
                 W.Done(&HFD, 2, 0, 0)
                 Return Nothing
             End If
-            FILE = Path.Combine(DATA, SERVED.First(Function(X) X.EndsWith("\" & NAME & ".mdf", StringComparison.OrdinalIgnoreCase)).Substring(DBPATH.Length).Replace(".mdf", ".db"))
+            FILE = Path.Combine(DATA, MDF.Substring(DBPATH.Length).Replace(".mdf", ".db"))
             DBNAME = ATTACH
         End If
         T.PacketSize = Math.Max(512, BitConverter.ToInt32(M, 8))
