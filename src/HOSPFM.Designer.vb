@@ -44,7 +44,6 @@ Partial Class HOSPFM
         Me.YAKU_NUD.Name = "YAKU_NUD"
         Me.YAKU_NUD.Size = New System.Drawing.Size(60, 23)
         Me.YAKU_NUD.TabIndex = 1
-        Me.YAKU_NUD.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.YAKU_NUD.Value = New Decimal(New Integer() {3, 0, 0, 0})
         '
         'Label2

@@ -36,12 +36,12 @@ Public Class PDFSUB
 
     Private Sub PDFSUB_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        ' The shared fields start at zero on first use. MinimumSize raises any smaller stored
-        ' width or height.
+        ' The shared fields start at zero on first use; a smaller stored width or height is
+        ' raised to MinimumSize here, since Mono does not raise it.
         Me.Left = ME_LEF             '表示位置復元
         Me.Top = ME_TOP
-        Me.Width = ME_YOKO
-        Me.Height = ME_TATE
+        Me.Width = Math.Max(ME_YOKO, MinimumSize.Width)
+        Me.Height = Math.Max(ME_TATE, MinimumSize.Height)
         '次にフォーム・イベントを許可
         FMOK = 1
         '

@@ -20,10 +20,13 @@ Public Class ListTests
         Put(Path.Combine(W, "FACE"), "TKKsiquc01res_20261201091000000100.xml", 10)
         Put(Path.Combine(W, "RES"), "YZKsiquc01res_20261201092000000100.pdf", 20)
         PDFSUB.PDFCHKD = False
+        ' As on a PC without a per-PC INI: no stored bounds.
+        PDFSUB.ME_YOKO = 0 : PDFSUB.ME_TATE = 0
         Forms.TOPFM.Show()
         Try
             Forms.TOPFM.KEY_KEN.PerformClick()
             Dim P = Forms.PDFSUB
+            Assert.True(P.Width >= P.MinimumSize.Width AndAlso P.Height >= P.MinimumSize.Height, P.Size.ToString())
             Assert.Equal({" 002|× 2026/12/01 09:10:00|", " 001|2026/12/01 09:00:00|"}, Rows(P.TOKUVEW))
             Assert.Equal({" 001|2026/12/01 09:20:00|"}, Rows(P.YAKUVEW))
             ' Opening a non-PDF entry says there is nothing to show, and marks it seen.

@@ -29,8 +29,10 @@ Public Class StartTests
             LINES(5) = "100" : LINES(6) = "200"
             File.WriteAllLines(INI, LINES)
             P = RunApp(APP, SQL)
-            Dim WID = XWindow("ＳＨＩＫＡＫＵ*")
+            ' The toolbar's own title ("ＳＨＩＫＡＫＵ ：" while it waits), not IPFM2's, which shows during START.
+            Dim WID = XWindow("ＳＨＩＫＡＫＵ [:：]*")
             Assert.NotEqual("", WID)
+            WaitFor(Function() XPosition(WID) = "100,200", 20)
             Assert.Equal("100,200", XPosition(WID))
         Finally
             If Not P.HasExited Then P.Kill()

@@ -192,8 +192,11 @@ Friend Module TestSupport
         XDO("mousemove --window " & WID & " 8 8 click 1")
     End Sub
 
+    ''' <summary>The window's place as "x,y", or "" once it is gone.</summary>
     Public Function XPosition(ByVal WID As String) As String
-        Return XDO("getwindowgeometry " & WID).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)(1).Split(":"c)(1).Split("("c)(0).Trim()
+        Dim L = XDO("getwindowgeometry " & WID).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        If L.Length < 2 Then Return ""
+        Return L(1).Split(":"c)(1).Split("("c)(0).Trim()
     End Function
 
     ''' <summary>Pumps messages until COND holds or SECONDS pass.</summary>

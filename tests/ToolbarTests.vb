@@ -93,6 +93,16 @@ Public Class ToolbarTests
         End Try
     End Sub
 
+    ''' <summary>Which pixels of C are dark as drawn on the X screen, once what is pending is painted.</summary>
+    Private Function OnScreen(ByVal C As Control) As String
+        WaitFor(Function() False, 1)
+        Using BMP As New Drawing.Bitmap(C.Width, C.Height), G = Drawing.Graphics.FromImage(BMP)
+            G.CopyFromScreen(C.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, C.Size)
+            Return String.Concat(From Y In Enumerable.Range(0, C.Height) From X In Enumerable.Range(0, C.Width)
+                                 Select If(BMP.GetPixel(X, Y).GetBrightness() < 0.5, "#", "."))
+        End Using
+    End Function
+
     <Fact>
     Public Sub SettingsChangeTheMonthsKeptInThePerPcIni()
         NewWork()
@@ -102,12 +112,16 @@ Public Class ToolbarTests
             HOSPFM.YAKU_MUN = 3
             Answer(Sub() Forms.TOPFM.KEY_HOSP.PerformClick(), Sub(F)
                                                                   Assert.Equal(3D, CType(F, HOSPFM).YAKU_NUD.Value)
+                                                                  ' The box shows its number: the screen changes with it (no caret in it meanwhile).
+                                                                  CType(F, HOSPFM).KEY_END.Select()
+                                                                  Dim SHOWN = OnScreen(CType(F, HOSPFM).YAKU_NUD)
                                                                   CType(F, HOSPFM).YAKU_NUD.Value = 12
+                                                                  Assert.NotEqual(SHOWN, OnScreen(CType(F, HOSPFM).YAKU_NUD))
                                                                   CType(F, HOSPFM).KEY_END.PerformClick()
                                                               End Sub)
             Assert.Equal(3, HOSPFM.YAKU_MUN)
             Answer(Sub() Forms.TOPFM.KEY_HOSP.PerformClick(), Sub(F)
-                                                                  CType(F, HOSPFM).YAKU_NUD.Value = 12
+                                                                  CType(F, HOSPFM).YAKU_NUD.Text = "12"
                                                                   CType(F, HOSPFM).KEY_OK.PerformClick()
                                                               End Sub)
             Assert.Equal(12, HOSPFM.YAKU_MUN)
