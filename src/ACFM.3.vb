@@ -81,7 +81,7 @@ Partial Public Class ACFM
                 MsgBox("異常が発生し中止しました。", MsgBoxStyle.Critical, CRTSTR)
             End If
         Finally
-            shoriMOTO.Clone()
+            shoriMOTO.Dispose()
             MOTOAC.Close()
 
         End Try
@@ -129,7 +129,7 @@ Partial Public Class ACFM
                 MsgBox("異常が発生し中止しました。", MsgBoxStyle.Critical, CRTSTR)
             End If
         Finally
-            shoriMOTO.Clone()
+            shoriMOTO.Dispose()
             MOTOAC.Close()
 
         End Try
@@ -151,16 +151,19 @@ Partial Public Class ACFM
 
 
         UBINAC.Open()
-        WSATI = "SELECT TOP 1 * FROM 郵便 WHERE 郵便番号 LIKE @SATI"
-        SQLtext = WSATI + " ORDER BY 郵便番号 ASC;"
-        D2SET.Clear()
-        SQLDA = New SqlDataAdapter(SQLtext, UBINAC)
-        ' A "*" in the code becomes the SQL wildcard, and the trailing "%" turns the search into a
-        ' prefix match. TOP 1 with ascending order keeps only the lowest matching code.
-        SQLDA.SelectCommand.Parameters.AddWithValue("@SATI", SATI.Replace("*", "%") + "%")
-        SQLDA.Fill(D2SET, "郵便")
-
-        UBINAC.Close()
+        ' Closed even when the query fails, so the next lookup can open it again.
+        Try
+            WSATI = "SELECT TOP 1 * FROM 郵便 WHERE 郵便番号 LIKE @SATI"
+            SQLtext = WSATI + " ORDER BY 郵便番号 ASC;"
+            D2SET.Clear()
+            SQLDA = New SqlDataAdapter(SQLtext, UBINAC)
+            ' A "*" in the code becomes the SQL wildcard, and the trailing "%" turns the search into a
+            ' prefix match. TOP 1 with ascending order keeps only the lowest matching code.
+            SQLDA.SelectCommand.Parameters.AddWithValue("@SATI", SATI.Replace("*", "%") + "%")
+            SQLDA.Fill(D2SET, "郵便")
+        Finally
+            UBINAC.Close()
+        End Try
 
         Dim WJUS As String
         Dim HENKAT As String

@@ -36,7 +36,7 @@ Partial Public Class ACFM
         KARIMOJI = HENSU_PRT_TAG("225")
         MBUF = KARIMOJI
         SBUF = ""
-        CHK = InStr(KARIMOJI, " ")
+        CHK = InStr(KARIMOJI, "　")
         If CHK = 0 Then
             CHK = InStr(KARIMOJI, " ")
         End If

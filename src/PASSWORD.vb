@@ -36,8 +36,12 @@ Public Class PASSWORD
         Else
             START.SERVER_NAME = REG.GetValue("Server")
             START.SERVER_LOGU = REG.GetValue("LogIn")
-            START.SERVER_PASS = REG.GetValue("Pass")
+            Dim PAS As Object = REG.GetValue("Pass")
+            ' Saved encrypted for this Windows user (DPAPI); an older plain value is read as it is.
+            If TypeOf PAS Is Byte() Then PAS = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(PAS, Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+            START.SERVER_PASS = PAS
             START.SERVER_PUSH = CBool(CStr(REG.GetValue("Push")))
+            REG.Close()
         End If
         SVERTX00.Text = START.SERVER_NAME
         SVERTX01.Text = START.SERVER_LOGU
@@ -55,12 +59,16 @@ Public Class PASSWORD
     End Sub
     Private Sub KEY_OK_Click(sender As Object, e As EventArgs) Handles KEY_OK.Click
         Dim USP As String
+        ' The builder quotes a typed value that holds ";" or "=", so it stays one value.
+        Dim CSB As New SqlConnectionStringBuilder With {.DataSource = Trim(SVERTX00.Text)}
         If Trim(SVERTX01.Text) = "" Then
             USP = START.Server_ATATI_WIN
         Else
-            USP = START.Server_ATATI_SQL & ";User ID=" & Trim(SVERTX01.Text) & ";Password=" & Trim(SVERTX02.Text) & ";"
+            CSB.UserID = Trim(SVERTX01.Text)
+            CSB.Password = Trim(SVERTX02.Text)
+            USP = START.Server_ATATI_SQL & ";"
         End If
-        START.SQL_Server = "Data Source=" & Trim(SVERTX00.Text) & ";" & USP & "Pooling=False;AttachDbFilename="
+        START.SQL_Server = CSB.ConnectionString & ";" & USP & "Pooling=False;AttachDbFilename="
 
         If InStr(SVERTX00.Text, ".") Then
             START.PC_INTNET = True
@@ -95,7 +103,7 @@ Public Class PASSWORD
                 If PASCHK.Checked = False Then START.SERVER_PASS = ""
                 REG.SetValue("Server", START.SERVER_NAME)
                 REG.SetValue("LogIn", START.SERVER_LOGU)
-                REG.SetValue("Pass", START.SERVER_PASS)
+                REG.SetValue("Pass", System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(START.SERVER_PASS), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
                 REG.SetValue("Push", START.SERVER_PUSH)
                 REG.Close()
             End If
@@ -170,6 +178,7 @@ Public Class PASSWORD
                 For Each FRM As String In System.IO.Directory.GetFiles(START.INTEQ_DB_PATH, "*.MDF", IO.SearchOption.TopDirectoryOnly)
                     FLS = Microsoft.VisualBasic.Right(FRM, Len(FRM) - Len(START.INTEQ_DB_PATH))
                     If UCase(FLS) Like UCase("MEDServerLstH*.mdf") Or UCase(FLS) Like UCase("NextDrCloudLstH*.mdf") Then
+                        If CNT > UBound(SVMEI) Then ReDim Preserve SVMEI(CNT)
                         SVMEI(CNT) = FLS
                         CNT = CNT + 1
                     End If
@@ -205,6 +214,7 @@ Public Class PASSWORD
 
         Exit Function
 ERRSYORI:
+        ADDB.Dispose()
         Return ErrorToString()
 
     End Function

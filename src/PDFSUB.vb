@@ -361,7 +361,12 @@ LOOP_END:
             ' The default button is No, so pressing Enter does not delete.
             CHK = MsgBox(BUF & vbCrLf & vbCrLf & "削除しますか", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Text)
             If CHK = MsgBoxResult.Yes Then
-                System.IO.File.Delete(MBUF)
+                ' A file that cannot be deleted, such as one still open in its viewer, is reported.
+                Try
+                    System.IO.File.Delete(MBUF)
+                Catch ex As Exception
+                    MsgBox(BUF & vbCrLf & vbCrLf & "削除できませんでした。" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Text)
+                End Try
                 ' Both lists are rebuilt so that row numbers and indices match the folders again.
                 LIST_CHK("全")
             End If

@@ -68,10 +68,13 @@ Public Class POPFM
 
         TOKUVEW.GridLines = True
 
-        ' Before the first close these are zero; a zero size is raised to MinimumSize (240x400)
-        ' here, since Mono does not raise it and the anchored list would get a negative size.
-        Me.Left = ME_LEF
-        Me.Top = ME_TOP
+        ' Before the first close these are zero: the window then keeps the designer's centre-screen
+        ' place, and a zero size is raised to MinimumSize (240x400) here, since Mono does not raise
+        ' it and the anchored list would get a negative size.
+        If ME_LEF <> 0 Or ME_TOP <> 0 Then
+            Me.Left = ME_LEF
+            Me.Top = ME_TOP
+        End If
         Me.Width = Math.Max(ME_YOKO, MinimumSize.Width)
         Me.Height = Math.Max(ME_TATE, MinimumSize.Height)
 

@@ -199,6 +199,7 @@ Module START
                     End
 
                 Case "アタッチ不良"
+                    BUF = "サーバーにデータベースがアタッチされていません。"
                     MsgBox(BUF,
                                MsgBoxStyle.Critical, PROGRAM_GRA)
                     End
@@ -350,7 +351,8 @@ Module START
             Exit Sub
 
 VBERR1:
-            Call SR.Close()
+            ' SR is Nothing when the file could not be opened.
+            If SR IsNot Nothing Then SR.Close()
             MsgBox("設定ファイル　" & FILNAME & vbCrLf &
                    "が壊れている可能性があります。　削除した方が安全です。",
                    MsgBoxStyle.Critical, PROGRAM_GRA)
@@ -510,6 +512,11 @@ VBERR1:
         START_FIL_SAVE = -1
         MsgBox("[ " & FILNAME & " ] ファイル登録不良です。",
                MsgBoxStyle.Critical, PROGRAM_GRA)
+        ' The writer is closed outside the handler, since closing a failed one can fail again.
+        Resume VBERR2
+VBERR2:
+        On Error Resume Next
+        SW.Close()
         Exit Function
 
     End Function

@@ -355,8 +355,8 @@ Public Class TOPFM
         If OQSFLG = 2 Or XMLERRFILE <> "" Then
         Else
 
-            ' Any error jumps to L0, which only re-enables the timer. XML_NAME keeps whatever
-            ' value it had at the error, and ticks poll only while it is empty.
+            ' Any error jumps to L0, which renames the result as a shown one is renamed, so it is kept
+            ' in 履歴 and not read again, then empties XML_NAME so that ticks poll again.
             On Error GoTo L0
             Dim I As Integer = 0
 
@@ -490,6 +490,8 @@ Public Class TOPFM
 
             Exit Sub
 L0:
+            If FILEARU(XML_NAME) = True Then NAME_HEN("TXT", XML_NAME, ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text)
+            XML_NAME = ""
 
             Timer1.Enabled = True
         End If
@@ -659,6 +661,11 @@ L0:
         Dim HNPATH As String
         CCNM = InStr(MNAME, "_")
         TXNM = Microsoft.VisualBasic.Right(MNAME, Len(MNAME) - CCNM)
+        ' Characters not allowed in a file name become their full-width forms, as file-name fields
+        ' type them; otherwise the rename fails and the result would be shown again at each tick.
+        For Each C As Char In HNAME
+            HNAME = Replace(HNAME, C, TEXT_KeyPress(C, "NAM", 0, ""))
+        Next
         If STAIL = "TXT" Then
             HENMEI = HENMEI & "-" & HNAME & "_" & TXNM
         Else
@@ -903,7 +910,7 @@ L0:
     End Function
     ''' <summary>
     ''' The INSERT (SQLTX1) and the 名簿 UPDATE (SQLTX2) share one transaction. The 傷病名 update runs
-    ''' after Commit, so those two changes stay even if it fails.
+    ''' after Commit, so those two changes stay even if it fails, and the new カルテ番号 is returned.
     ''' </summary>
     Public Function SQLTX_FUKU_ADD(ByVal STAIL As String, ByVal MC_MOTO_ID As Integer, ByVal MC_KART_ID As Integer, ByVal KARUTE_MAI As Integer, ByVal SQLTX1 As String, ByVal SQLTX2 As String, ByVal SQLBYO As String) As Integer
         Dim DPSet As New DataSet("傷病名")
@@ -945,12 +952,14 @@ L0:
 
         Catch ex As Exception
 
+            ' The command drops its transaction at Commit.
+            If MCMND.Transaction Is Nothing Then Return MC_KART_ID
             MCMND.Transaction.Rollback()
             Return 0
 
         Finally
             MOTOAC.Close()
-            MCMND.Clone()
+            MCMND.Dispose()
         End Try
 
     End Function

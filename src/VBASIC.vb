@@ -178,8 +178,9 @@ Module VBASIC
                 'ファイル名用
                 If InStr("\/:.;*?""<>|,", KeyChar) = 0 Then Exit Select
                 ' Each reserved half-width character is swapped for the full-width one at the same
-                ' position, so both strings must keep the same order and length.
-                KeyChar = Mid("￥／：．；＊？""＜＞｜，", InStr("\/:.;*?""<>|,", KeyChar), 1)
+                ' position, so both strings must keep the same order and length. The full-width
+                ' quote is given as ChrW, since Visual Basic reads it as a quote in a literal.
+                KeyChar = Mid("￥／：．；＊？" & ChrW(&HFF02) & "＜＞｜，", InStr("\/:.;*?""<>|,", KeyChar), 1)
             Case "SUN"
                 If InStr("0123456789.-+", KeyChar) Then Exit Select Else KeyChar = Chr(0)
             Case "SUJ"
@@ -261,7 +262,8 @@ Module VBASIC
                 If InStr("MTSHRmtshr明大昭平令", Microsoft.VisualBasic.Left(DEYTX, 1)) <> 0 Then
                     '元号がある
                     NENGO = Microsoft.VisualBasic.Left(DEYTX, 1)
-                    NENP = Microsoft.VisualBasic.Right(NENP, Len(NENP) - 1)
+                    ' A kanji era stands here as its full two-character name, expanded above.
+                    NENP = Microsoft.VisualBasic.Right(NENP, Len(NENP) - If(InStr("明大昭平令", NENGO) <> 0, 2, 1))
                     NENP = Format(Val(NENP), "00")
                     DEYTX = NENGO & NENP & "/" & TUKIP & "/" & PIP
                 Else
@@ -346,11 +348,11 @@ Date_OK:
 
         Dim seireki As String = DEYTX
         ' With no era at the front, a year shorter than four characters is taken as a Reiwa year,
-        ' so "3/04" becomes "R3/04". If none of 年, / or space is found, TGTL stays 0 and Left gets
-        ' -1, which raises an error.
+        ' so "3/04" becomes "R3/04". The year ends at 年, /, - or a space.
         If InStr("令平昭大明RHSTMrhstm", Microsoft.VisualBasic.Left(DEYTX, 1)) = 0 Then
             TGTL = InStr(DEYTX, "年")
             If TGTL = 0 Then TGTL = InStr(DEYTX, "/")
+            If TGTL = 0 Then TGTL = InStr(DEYTX, "-")
             If TGTL = 0 Then TGTL = InStr(DEYTX, " ")
             If Len(Microsoft.VisualBasic.Left(DEYTX, TGTL - 1)) < 4 Then seireki = "R" & DEYTX
         End If

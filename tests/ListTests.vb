@@ -18,7 +18,7 @@ Public Class ListTests
         StartHost()
         Dim OLD = Put(Path.Combine(W, "RES"), "TKKsiquc01res_20261201090000000100.pdf", 0)
         Put(Path.Combine(W, "FACE"), "TKKsiquc01res_20261201091000000100.xml", 10)
-        Put(Path.Combine(W, "RES"), "YZKsiquc01res_20261201092000000100.pdf", 20)
+        Dim KEPT = Put(Path.Combine(W, "RES"), "YZKsiquc01res_20261201092000000100.pdf", 20)
         PDFSUB.PDFCHKD = False
         ' As on a PC without a per-PC INI: no stored bounds.
         PDFSUB.ME_YOKO = 0 : PDFSUB.ME_TATE = 0
@@ -45,9 +45,16 @@ Public Class ListTests
             Answer(Sub() P.KEY_DEL00.PerformClick(), Sub(F) CloseIt(F, DialogResult.Yes))
             Assert.False(File.Exists(OLD))
             Assert.Empty(Rows(P.TOKUVEW))
+            ' A file that cannot be deleted (held, as by its viewer) is reported and stays listed.
+            Process.Start("chattr", "+i " & KEPT).WaitForExit()
+            P.YAKUVEW.Items(0).Selected = True
+            SEEN = Answer(Sub() P.KEY_DEL01.PerformClick(), Sub(F) CloseIt(F, DialogResult.Yes))
+            Assert.Contains("削除できませんでした", BoxText(SEEN.Last()))
+            Assert.Single(Rows(P.YAKUVEW))
             P.Close()
             Assert.True(PDFSUB.PDFCHKD)
         Finally
+            Process.Start("chattr", "-i " & KEPT).WaitForExit()
             PDFSUB.PDFCHKD = False
             Forms.TOPFM.Dispose()
         End Try

@@ -46,7 +46,15 @@ Public Class LoginTests
             Dim REG = Registry.CurrentUser.OpenSubKey(KEY)
             Assert.Equal("localhost," & PORT, REG.GetValue("Server"))
             Assert.Equal("sa", REG.GetValue("LogIn"))
-            Assert.Equal("sa", REG.GetValue("Pass"))
+            ' The password is kept encrypted, and the dialog shows it again at the next start.
+            Assert.IsType(Of Byte())(REG.GetValue("Pass"))
+            Dim SHOWN As String = ""
+            Answer(Sub() Forms.PASSWORD.ShowDialog(), Sub(F)
+                                                          SHOWN = CType(F, PASSWORD).SVERTX02.Text
+                                                          CType(F, PASSWORD).KEY_END.PerformClick()
+                                                      End Sub)
+            Forms.PASSWORD.Dispose()
+            Assert.Equal("sa", SHOWN)
         Finally
             Registry.CurrentUser.DeleteSubKeyTree(KEY, False)
         End Try

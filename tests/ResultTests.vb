@@ -39,10 +39,34 @@ Public Class ResultTests
         Assert.Equal({"150-0002", "東京都渋谷区", "渋谷９－９"}, DAT.Skip(19).Take(3))
         Assert.Equal({"01130012", "５６", "７８", "00"}, DAT.Skip(26).Take(4))
         Assert.True(File.Exists(Path.Combine(W, "RES", "OQSsiquc01res-高橋　次郎_20261215100000000100.XML")))
+        ' Kana parted by a full-width space is split as well.
+        PutResult(W, "J5-new-person.XML", "20261215100000000200", "タカハシ ジロウ", "タカハシ　ジロウ")
+        Poll(Sub(F) CType(F, RETFM).KEY_END.PerformClick())
+        DAT = File.ReadAllText(Path.Combine(W, "DAT", "OQS_20261215100000000200.DAT")).TrimStart(ChrW(&HFEFF)).TrimEnd().Split("|"c)
+        Assert.Equal({"タカハシ", "ジロウ"}, DAT.Skip(13).Take(2))
+        ' A name holding a character not allowed in file names: still renamed, so not shown again.
+        PutResult(W, "J5-new-person.XML", "20261215100000000300", "<Name>高橋　次郎", "<Name>高橋　次/郎")
+        Assert.Single(Poll(Sub(F) CType(F, RETFM).KEY_END.PerformClick()))
+        Assert.Empty(Poll(Sub(F) CloseIt(F)))
+        Assert.True(File.Exists(Path.Combine(W, "RES", "OQSsiquc01res-高橋　次／郎_20261215100000000300.XML")))
+    End Sub
+
+    <Fact>
+    Public Sub AResultThatFailsIsKeptInTheHistoryAndPollingGoesOn()
+        ' Chart number 100901 has no 名簿 row, so reading the patient fails.
+        PutResult(W, "J6-chart-number.XML", "20261215101100000100", "MEDSV_100101", "MEDSV_100901")
+        Assert.Empty(Poll(Sub(F) CloseIt(F)))
+        Assert.True(File.Exists(Path.Combine(W, "RES", "OQSsiquc01res-山田　太郎_20261215101100000100.XML")))
+        ' The timer goes on to the next result.
+        Dim NEXTRES = PutResult(W, "J5-new-person.XML", "20261215101200000100")
+        Dim SEEN = Answer(Sub() WaitFor(Function() Not File.Exists(NEXTRES), 5), Sub(F) CType(F, RETFM).KEY_END.PerformClick())
+        Assert.IsType(Of RETFM)(SEEN.Single())
     End Sub
 
     <Fact>
     Public Sub TheChartNumberInTheResultOpensThePatientAndChangeWritesTheCheckedRows()
+        ' A birth date the host database holds with dashes.
+        Sql("UPDATE 名簿 SET 生年月日 = '1980-04-05' WHERE 患者番号 = 1001")
         PutResult(W, "J6-chart-number.XML", "20261215100100000100")
         Dim ROWS As New List(Of String)
         Poll(Sub(F)
@@ -54,6 +78,7 @@ Public Class ResultTests
                  G.KEY_HEN.PerformClick()
              End Sub)
         Assert.Equal("氏名|山田　太郎|←|False", ROWS(0))
+        Assert.Equal("生年月日|昭55年04月05日|昭55年04月05日|True", ROWS(2))
         Assert.Equal("郵便番号|100-0001|160-0022|True", ROWS(4))
         Assert.Equal("住所１|東京都千代田区|東京都新宿区|True", ROWS(5))
         Assert.Equal("住所２|千代田１－１|新宿５－５|True", ROWS(6))

@@ -11,6 +11,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AnIniThatCannotBeOpenedGivesItsMessage()
+        Dim APP = NewApp(NewWork(), True)
+        Process.Start("chmod", "000 " & Path.Combine(APP, "OQS_Shikaku.INI")).WaitForExit()
+        ' Without the capabilities that let root pass file modes, the INI cannot be opened.
+        Dim P = Process.Start(New ProcessStartInfo("setpriv", "--bounding-set=-dac_override,-dac_read_search mono " & Path.Combine(APP, "SVWEBAPI.exe") & " """ & SQL & """") With {.UseShellExecute = False})
+        Try
+            ' The broken-file message, then the wrong-PC one; each is answered and the program ends.
+            Assert.NotEqual("", XWindow("OK"))
+            Dim T As Date = Now.AddSeconds(20)
+            While Not P.HasExited AndAlso Now < T
+                XClick(XWindow("OK", 1))
+            End While
+            Assert.True(P.HasExited)
+            Assert.Equal(0, P.ExitCode)
+        Finally
+            If Not P.HasExited Then P.Kill()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StartsToTheToolbarAndKeepsItsPlaceAcrossEndAndRestart()
         Dim W = NewWork()
         Dim APP = NewApp(W, True)
