@@ -1,5 +1,21 @@
-Partial Class ACFM
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class ACFM
     Inherits System.Windows.Forms.Form
+
+    'Form は dispose をオーバーライドしてコンポーネントの一覧をクリーンアップします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
 
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  
@@ -2090,4 +2106,198 @@ Partial Class ACFM
         Me.PerformLayout
 
 End Sub
+
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents KD_FUTAN3 As System.Windows.Forms.ListBox
+    Friend WithEvents KD_FUTAN2 As System.Windows.Forms.ListBox
+    Friend WithEvents KOUHILST2 As System.Windows.Forms.ListBox
+    Friend WithEvents PR_KINLST As System.Windows.Forms.ListBox
+    Friend WithEvents KOUHILST As System.Windows.Forms.ListBox
+    Friend WithEvents KD_HOJCB As System.Windows.Forms.ListBox
+    Friend WithEvents KD_WARIBICX As System.Windows.Forms.ListBox
+    Friend WithEvents KD_WARISMOX As System.Windows.Forms.ListBox
+    Friend WithEvents KD_WARIBIC As System.Windows.Forms.ListBox
+    Friend WithEvents KD_WARISMO As System.Windows.Forms.ListBox
+    Friend WithEvents HOKENBSLST As System.Windows.Forms.ListBox
+    Friend WithEvents KD_WARICB As System.Windows.Forms.ListBox
+    Friend WithEvents PR_0KINLST02 As System.Windows.Forms.ListBox
+    Friend WithEvents PR_0KINLST01 As System.Windows.Forms.ListBox
+    Friend WithEvents PR_0KINLST00 As System.Windows.Forms.ListBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents KD_FUTAN As System.Windows.Forms.ListBox
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents LST_MXL3 As System.Windows.Forms.ListBox
+    Friend WithEvents LST_MXL2 As System.Windows.Forms.ListBox
+    Friend WithEvents LST_MXL As System.Windows.Forms.ListBox
+    Friend WithEvents LST_TAG As System.Windows.Forms.ListBox
+    Friend WithEvents LST_ID As System.Windows.Forms.ListBox
+    Friend WithEvents TX_BSYO As System.Windows.Forms.TextBox
+    Friend WithEvents TX_BSYO01 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_BSYO00 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_UBIN As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents KD_HOCB3 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_OMCB As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents KD_HOKBN As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents PT_RETSTR As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents FT_6SAI As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents KO_FTAN As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents KD_HODEY00 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents KD_HODEY01 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents KD_FNAME As System.Windows.Forms.TextBox
+    Friend WithEvents KD_EDABAN As System.Windows.Forms.TextBox
+    Friend WithEvents KD_KIGOBAN As System.Windows.Forms.TextBox
+    Friend WithEvents KD_KIGOCB As System.Windows.Forms.TextBox
+    Friend WithEvents KD_BCOD As System.Windows.Forms.TextBox
+    Friend WithEvents TX_BASDEY As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents KO_FT70 As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents KD_HODEY02 As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents KD_HODEY03 As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents PT_SYORI As System.Windows.Forms.TextBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents PT_SYUBT As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents PT_RETOK As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents PT_ERRSTR As System.Windows.Forms.TextBox
+    Friend WithEvents PT_ENDOK As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents KN_KUNMEI As System.Windows.Forms.TextBox
+    Friend WithEvents KN_SYUMOJ As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents KN_EN As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents KN_ST As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents KN_KBN As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents KN_SYU As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents FLG_KIN As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents SK02 As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents SK01 As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents FLG_YAKU As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents FLG_KEN As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents TX_FURI01 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_FURI00 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_NAME01 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_NAME00 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents KD_WARIBICTX As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents KD_WARISMOTX As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents KD_HOCB1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents KD_HOCB2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TX_STR As System.Windows.Forms.TextBox
+    Friend WithEvents KD_BOTCB As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents KD_TEKIKU As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents RT_HONEI As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents TX_FURI2 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_NAME2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TX_OMCB2 As System.Windows.Forms.TextBox
+    Friend WithEvents TX_OMCB1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents KN_BTDEY As System.Windows.Forms.TextBox
+    Friend WithEvents IMA_DATE As System.Windows.Forms.TextBox
+    Friend WithEvents XMLFLST As System.Windows.Forms.ListBox
+    Friend WithEvents OQSLST As System.Windows.Forms.ListBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents TX_KART As System.Windows.Forms.TextBox
+    Friend WithEvents KD_WARI As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents TK_KUBSTR3 As System.Windows.Forms.TextBox
+    Friend WithEvents TK_KUBSTR2 As System.Windows.Forms.TextBox
+    Friend WithEvents TK_KUBSTR1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents TK_KIN3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents TK_EN3 As System.Windows.Forms.TextBox
+    Friend WithEvents TK_KIN2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents TK_ST3 As System.Windows.Forms.TextBox
+    Friend WithEvents TK_KIN1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents TK_EN2 As System.Windows.Forms.TextBox
+    Friend WithEvents TK_KUBUN3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents TK_EN1 As System.Windows.Forms.TextBox
+    Friend WithEvents TK_ST2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents TK_ST1 As System.Windows.Forms.TextBox
+    Friend WithEvents TK_KUBUN2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents TK_KUBUN1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents FLG_TOK1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents PX_ERRMOJ As System.Windows.Forms.TextBox
+    Friend WithEvents NAMELST As System.Windows.Forms.ListBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents PT_CODO As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents PT_DEY As System.Windows.Forms.TextBox
+    Friend WithEvents YAKULST3 As System.Windows.Forms.ListBox
+    Friend WithEvents TOKULST3 As System.Windows.Forms.ListBox
+    Friend WithEvents FXYLST As System.Windows.Forms.ListBox
+    Friend WithEvents FXTLST As System.Windows.Forms.ListBox
+    Friend WithEvents KD_BCOD2 As System.Windows.Forms.TextBox
+    Friend WithEvents TYLST As System.Windows.Forms.ListBox
+    Friend WithEvents SATI_DEY00 As System.Windows.Forms.TextBox
+    Friend WithEvents SATI_DEY01 As System.Windows.Forms.TextBox
+    Friend WithEvents KD_HOCB4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents WARI9TX As System.Windows.Forms.TextBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents FLG_SIN As System.Windows.Forms.TextBox
 End Class
