@@ -1,4 +1,3 @@
-Imports SV_WEBAPI.CLS_COMMON
 Imports System.Xml
 
 Partial Public Class ACFM
