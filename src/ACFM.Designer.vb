@@ -166,7 +166,7 @@ Partial Public Class ACFM
         Me.TX_FURI00 = New System.Windows.Forms.TextBox()
         Me.TX_NAME01 = New System.Windows.Forms.TextBox()
         Me.TX_NAME00 = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.KEY_QUIT = New System.Windows.Forms.Button()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.Label47 = New System.Windows.Forms.Label()
         Me.PT_CODO = New System.Windows.Forms.TextBox()
@@ -1593,14 +1593,14 @@ Partial Public Class ACFM
         Me.TX_NAME00.Size = New System.Drawing.Size(56, 20)
         Me.TX_NAME00.TabIndex = 42
         '
-        'Button1
+        'KEY_QUIT
         '
-        Me.Button1.Location = New System.Drawing.Point(732, 40)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(84, 28)
-        Me.Button1.TabIndex = 248
-        Me.Button1.Text = "END"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.KEY_QUIT.Location = New System.Drawing.Point(732, 40)
+        Me.KEY_QUIT.Name = "KEY_QUIT"
+        Me.KEY_QUIT.Size = New System.Drawing.Size(84, 28)
+        Me.KEY_QUIT.TabIndex = 248
+        Me.KEY_QUIT.Text = "END"
+        Me.KEY_QUIT.UseVisualStyleBackColor = True
         '
         'GroupBox4
         '
@@ -2069,7 +2069,7 @@ Partial Public Class ACFM
         Me.Controls.Add(Me.XMLFLST)
         Me.Controls.Add(Me.TX_STR)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.KEY_QUIT)
         Me.Controls.Add(Me.GroupBox14)
         Me.Controls.Add(Me.GroupBox8)
         Me.Controls.Add(Me.GroupBox12)
@@ -2215,7 +2215,7 @@ End Sub
     Friend WithEvents TX_FURI00 As System.Windows.Forms.TextBox
     Friend WithEvents TX_NAME01 As System.Windows.Forms.TextBox
     Friend WithEvents TX_NAME00 As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents KEY_QUIT As System.Windows.Forms.Button
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents KD_WARIBICTX As System.Windows.Forms.TextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label

@@ -3,7 +3,7 @@ Imports System.Xml
 Partial Public Class ACFM
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub KEY_QUIT_Click(sender As System.Object, e As System.EventArgs) Handles KEY_QUIT.Click
         End
     End Sub
 

@@ -41,7 +41,7 @@ Partial Class ERRFM
         Me.Label3 = New System.Windows.Forms.Label()
         Me.LB_FURI = New System.Windows.Forms.TextBox()
         Me.LB_NAME = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.KEY_QUIT = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.LABE_N = New System.Windows.Forms.Label()
         Me.LABE_F = New System.Windows.Forms.Label()
@@ -224,15 +224,15 @@ Partial Class ERRFM
         Me.LB_NAME.Size = New System.Drawing.Size(212, 21)
         Me.LB_NAME.TabIndex = 265
         '
-        'Button1
+        'KEY_QUIT
         '
-        Me.Button1.Location = New System.Drawing.Point(32, 316)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(84, 36)
-        Me.Button1.TabIndex = 268
-        Me.Button1.Text = "END"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.KEY_QUIT.Location = New System.Drawing.Point(32, 316)
+        Me.KEY_QUIT.Name = "KEY_QUIT"
+        Me.KEY_QUIT.Size = New System.Drawing.Size(84, 36)
+        Me.KEY_QUIT.TabIndex = 268
+        Me.KEY_QUIT.Text = "END"
+        Me.KEY_QUIT.UseVisualStyleBackColor = True
+        Me.KEY_QUIT.Visible = False
         '
         'Panel1
         '
@@ -240,7 +240,7 @@ Partial Class ERRFM
         Me.Panel1.Controls.Add(Me.LABE_N)
         Me.Panel1.Controls.Add(Me.LABE_F)
         Me.Panel1.Controls.Add(Me.PictureBox1)
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.KEY_QUIT)
         Me.Panel1.Controls.Add(Me.KEY_END)
         Me.Panel1.Controls.Add(Me.Label3)
         Me.Panel1.Controls.Add(Me.Label6)
@@ -324,7 +324,7 @@ Partial Class ERRFM
     Friend WithEvents Label3 As Label
     Friend WithEvents LB_FURI As TextBox
     Friend WithEvents LB_NAME As TextBox
-    Friend WithEvents Button1 As Button
+    Friend WithEvents KEY_QUIT As Button
     Friend WithEvents Panel1 As Panel
     Friend WithEvents LABE_F As Label
     Friend WithEvents LABE_N As Label

@@ -18,7 +18,7 @@ Public Class ERRFM
         Me.TopMost = True
         Me.Text = PROGRAM_GRA
         If COM_LINE = "KEN" Then
-            Me.Button1.Visible = True
+            Me.KEY_QUIT.Visible = True
         End If
         ARULB2.Text = TOPFM.HOKEN_CRT & ACFM.PT_RETSTR.Text
         ARULB2.Text = Replace(ARULB2.Text, "無効（新しい資格あり） (その他) ", "無効（新しい資格あり） ")
@@ -55,7 +55,7 @@ Public Class ERRFM
     ''' End stops the whole application, not just this dialog. The button is shown only when
     ''' COM_LINE is "KEN".
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub KEY_QUIT_Click(sender As Object, e As EventArgs) Handles KEY_QUIT.Click
         End
     End Sub
 

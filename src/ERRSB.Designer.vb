@@ -27,7 +27,7 @@ Partial Class ERRSB
         Me.KEY_END = New System.Windows.Forms.Button()
         Me.PT_ERRSTR = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.KEY_QUIT = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
@@ -76,21 +76,21 @@ Partial Class ERRSB
         Me.Label1.TabIndex = 278
         Me.Label1.Text = "メッセージ："
         '
-        'Button1
+        'KEY_QUIT
         '
-        Me.Button1.Location = New System.Drawing.Point(48, 84)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(84, 36)
-        Me.Button1.TabIndex = 280
-        Me.Button1.Text = "END"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.KEY_QUIT.Location = New System.Drawing.Point(48, 84)
+        Me.KEY_QUIT.Name = "KEY_QUIT"
+        Me.KEY_QUIT.Size = New System.Drawing.Size(84, 36)
+        Me.KEY_QUIT.TabIndex = 280
+        Me.KEY_QUIT.Text = "END"
+        Me.KEY_QUIT.UseVisualStyleBackColor = True
+        Me.KEY_QUIT.Visible = False
         '
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.SystemColors.Control
         Me.Panel1.Controls.Add(Me.PT_ERRSTR)
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.KEY_QUIT)
         Me.Panel1.Controls.Add(Me.PictureBox1)
         Me.Panel1.Controls.Add(Me.KEY_END)
         Me.Panel1.Controls.Add(Me.Label1)
@@ -124,6 +124,6 @@ Partial Class ERRSB
     Friend WithEvents KEY_END As System.Windows.Forms.Button
     Friend WithEvents PT_ERRSTR As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents KEY_QUIT As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
 End Class

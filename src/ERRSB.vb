@@ -6,7 +6,7 @@ Public Class ERRSB
         TopMost = True
         Text = PROGRAM_GRA
         If COM_LINE = "KEN" Then
-            Button1.Visible = True
+            KEY_QUIT.Visible = True
         End If
         ' PX_ERRMOJ takes precedence; ACFM.PT_ERRSTR is shown only when PX_ERRMOJ is empty.
         If ACFM.PX_ERRMOJ.Text = "" Then
@@ -24,7 +24,7 @@ Public Class ERRSB
     ''' <summary>
     ''' End halts the whole application at once, without raising any form's closing events.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub KEY_QUIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KEY_QUIT.Click
         End
     End Sub
 End Class

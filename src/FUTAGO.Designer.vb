@@ -28,7 +28,7 @@ Partial Class FUTAGO
         Me.KEY_OK = New System.Windows.Forms.Button
         Me.BGRD = New System.Windows.Forms.DataGridView
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.KEY_QUIT = New System.Windows.Forms.Button
         Me.KEY_END = New System.Windows.Forms.Button
         Me.Label6 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
@@ -52,7 +52,7 @@ Partial Class FUTAGO
         Me.Panel1.Controls.Add(Me.KEY_OK)
         Me.Panel1.Controls.Add(Me.BGRD)
         Me.Panel1.Controls.Add(Me.PictureBox1)
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.KEY_QUIT)
         Me.Panel1.Controls.Add(Me.KEY_END)
         Me.Panel1.Controls.Add(Me.Label6)
         Me.Panel1.Controls.Add(Me.Label10)
@@ -111,15 +111,15 @@ Partial Class FUTAGO
         Me.PictureBox1.TabIndex = 253
         Me.PictureBox1.TabStop = False
         '
-        'Button1
+        'KEY_QUIT
         '
-        Me.Button1.Location = New System.Drawing.Point(32, 424)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(84, 36)
-        Me.Button1.TabIndex = 268
-        Me.Button1.Text = "END"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.KEY_QUIT.Location = New System.Drawing.Point(32, 424)
+        Me.KEY_QUIT.Name = "KEY_QUIT"
+        Me.KEY_QUIT.Size = New System.Drawing.Size(84, 36)
+        Me.KEY_QUIT.TabIndex = 268
+        Me.KEY_QUIT.Text = "END"
+        Me.KEY_QUIT.UseVisualStyleBackColor = True
+        Me.KEY_QUIT.Visible = False
         '
         'KEY_END
         '
@@ -263,7 +263,7 @@ Partial Class FUTAGO
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents KEY_QUIT As System.Windows.Forms.Button
     Friend WithEvents KEY_END As System.Windows.Forms.Button
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label

@@ -16,7 +16,7 @@ Public Class FUTAGO
         Me.Text = START.PROGRAM_GRA
 
         If START.COM_LINE = "KEN" Then
-            Button1.Visible = True
+            KEY_QUIT.Visible = True
         End If
         ARULB2.Text = " △ " & TOPFM.HOKEN_CRT & ACFM.PT_RETSTR.Text
         ' Drops " (その他)" only when it follows this exact status text.
@@ -97,7 +97,7 @@ Public Class FUTAGO
     ''' <summary>
     ''' End stops the whole process, not just this form.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub KEY_QUIT_Click(sender As Object, e As EventArgs) Handles KEY_QUIT.Click
         End
     End Sub
 

@@ -38,7 +38,7 @@ Partial Class GRAFM
         Me.PANELA = New System.Windows.Forms.Panel()
         Me.ARUTYLB = New System.Windows.Forms.Label()
         Me.KEY_HEN = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.KEY_QUIT00 = New System.Windows.Forms.Button()
         Me.PANELB = New System.Windows.Forms.Panel()
         Me.ARUTYLB2 = New System.Windows.Forms.Label()
         Me.PT_ERRSTR = New System.Windows.Forms.TextBox()
@@ -62,7 +62,7 @@ Partial Class GRAFM
         Me.LB_HO1 = New System.Windows.Forms.TextBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.KEY_QUIT01 = New System.Windows.Forms.Button()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.ARULB2 = New System.Windows.Forms.Label()
         Me.KEY_END01 = New System.Windows.Forms.Button()
@@ -224,7 +224,7 @@ Partial Class GRAFM
         Me.PANELA.BackColor = System.Drawing.SystemColors.Control
         Me.PANELA.Controls.Add(Me.ARUTYLB)
         Me.PANELA.Controls.Add(Me.KEY_HEN)
-        Me.PANELA.Controls.Add(Me.Button2)
+        Me.PANELA.Controls.Add(Me.KEY_QUIT00)
         Me.PANELA.Controls.Add(Me.PGRD)
         Me.PANELA.Controls.Add(Me.KEY_END00)
         Me.PANELA.Controls.Add(Me.ARULB)
@@ -256,15 +256,15 @@ Partial Class GRAFM
         Me.KEY_HEN.Text = "変更"
         Me.KEY_HEN.UseVisualStyleBackColor = True
         '
-        'Button2
+        'KEY_QUIT00
         '
-        Me.Button2.Location = New System.Drawing.Point(168, 16)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(72, 28)
-        Me.Button2.TabIndex = 279
-        Me.Button2.Text = "END"
-        Me.Button2.UseVisualStyleBackColor = True
-        Me.Button2.Visible = False
+        Me.KEY_QUIT00.Location = New System.Drawing.Point(168, 16)
+        Me.KEY_QUIT00.Name = "KEY_QUIT00"
+        Me.KEY_QUIT00.Size = New System.Drawing.Size(72, 28)
+        Me.KEY_QUIT00.TabIndex = 279
+        Me.KEY_QUIT00.Text = "END"
+        Me.KEY_QUIT00.UseVisualStyleBackColor = True
+        Me.KEY_QUIT00.Visible = False
         '
         'PANELB
         '
@@ -274,7 +274,7 @@ Partial Class GRAFM
         Me.PANELB.Controls.Add(Me.PANEL_X)
         Me.PANELB.Controls.Add(Me.PictureBox1)
         Me.PANELB.Controls.Add(Me.Label3)
-        Me.PANELB.Controls.Add(Me.Button1)
+        Me.PANELB.Controls.Add(Me.KEY_QUIT01)
         Me.PANELB.Controls.Add(Me.Label4)
         Me.PANELB.Controls.Add(Me.ARULB2)
         Me.PANELB.Location = New System.Drawing.Point(568, 4)
@@ -539,15 +539,15 @@ Partial Class GRAFM
         Me.Label3.TabIndex = 335
         Me.Label3.Text = "メッセージ："
         '
-        'Button1
+        'KEY_QUIT01
         '
-        Me.Button1.Location = New System.Drawing.Point(408, 16)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(72, 36)
-        Me.Button1.TabIndex = 293
-        Me.Button1.Text = "END"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.KEY_QUIT01.Location = New System.Drawing.Point(408, 16)
+        Me.KEY_QUIT01.Name = "KEY_QUIT01"
+        Me.KEY_QUIT01.Size = New System.Drawing.Size(72, 36)
+        Me.KEY_QUIT01.TabIndex = 293
+        Me.KEY_QUIT01.Text = "END"
+        Me.KEY_QUIT01.UseVisualStyleBackColor = True
+        Me.KEY_QUIT01.Visible = False
         '
         'Label4
         '
@@ -1029,8 +1029,8 @@ Partial Class GRAFM
     Friend WithEvents PANELA As System.Windows.Forms.Panel
     Friend WithEvents PANELB As System.Windows.Forms.Panel
     Friend WithEvents KEY_END01 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents KEY_QUIT00 As System.Windows.Forms.Button
+    Friend WithEvents KEY_QUIT01 As System.Windows.Forms.Button
     Friend WithEvents PANEL2 As System.Windows.Forms.GroupBox
     Friend WithEvents MASK2 As System.Windows.Forms.Panel
     Friend WithEvents Label8 As System.Windows.Forms.Label

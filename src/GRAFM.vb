@@ -31,8 +31,8 @@ Public Class GRAFM
         TopMost = True
 
         If COM_LINE = "KEN" Then
-            Button1.Visible = True
-            Button2.Visible = True
+            KEY_QUIT01.Visible = True
+            KEY_QUIT00.Visible = True
         End If
 
 
@@ -669,7 +669,7 @@ Public Class GRAFM
     ''' End stops the whole application at once, without the usual form closing events. These
     ''' buttons are visible only when COM_LINE is "KEN".
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click
+    Private Sub KEY_QUIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KEY_QUIT01.Click, KEY_QUIT00.Click
         End
     End Sub
 

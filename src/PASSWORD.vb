@@ -8,7 +8,7 @@ Public Class PASSWORD
     Dim PMCMND As New SqlCommand
     Dim KEYNAME As String = "Software\MEDServer\Open"
 
-    Private Sub PAS01_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PASSWORD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim AAA As String
         Me.Text = Me.Text & " [ " & START.PROGRAM_GRA & " ]"
         START.SERVER_GO_TYPE = ""

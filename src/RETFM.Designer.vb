@@ -40,7 +40,7 @@ Partial Class RETFM
         Me.LB_FURI = New System.Windows.Forms.TextBox()
         Me.LB_NAME = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.KEY_QUIT = New System.Windows.Forms.Button()
         Me.PANELB = New System.Windows.Forms.GroupBox()
         Me.MASK1 = New System.Windows.Forms.Panel()
         Me.Label7 = New System.Windows.Forms.Label()
@@ -282,16 +282,16 @@ Partial Class RETFM
         Me.Label1.TabIndex = 276
         Me.Label1.Text = "メッセージ："
         '
-        'Button1
+        'KEY_QUIT
         '
-        Me.Button1.Location = New System.Drawing.Point(336, 532)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(4)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(72, 36)
-        Me.Button1.TabIndex = 278
-        Me.Button1.Text = "END"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.KEY_QUIT.Location = New System.Drawing.Point(336, 532)
+        Me.KEY_QUIT.Margin = New System.Windows.Forms.Padding(4)
+        Me.KEY_QUIT.Name = "KEY_QUIT"
+        Me.KEY_QUIT.Size = New System.Drawing.Size(72, 36)
+        Me.KEY_QUIT.TabIndex = 278
+        Me.KEY_QUIT.Text = "END"
+        Me.KEY_QUIT.UseVisualStyleBackColor = True
+        Me.KEY_QUIT.Visible = False
         '
         'PANELB
         '
@@ -607,7 +607,7 @@ Partial Class RETFM
         Me.Panel1.Controls.Add(Me.KEY_END)
         Me.Panel1.Controls.Add(Me.PANELB)
         Me.Panel1.Controls.Add(Me.Label2)
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.KEY_QUIT)
         Me.Panel1.Controls.Add(Me.LB_NAME)
         Me.Panel1.Controls.Add(Me.ARULB2)
         Me.Panel1.Controls.Add(Me.Label1)
@@ -744,7 +744,7 @@ Partial Class RETFM
     Friend WithEvents LB_FURI As System.Windows.Forms.TextBox
     Friend WithEvents LB_NAME As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents KEY_QUIT As System.Windows.Forms.Button
     Friend WithEvents PANELB As System.Windows.Forms.GroupBox
     Friend WithEvents KN_BTDEY As System.Windows.Forms.TextBox
     Friend WithEvents Label28 As System.Windows.Forms.Label

@@ -4,7 +4,7 @@ Public Class RETFM
         Me.TopMost = True
         Me.Text = PROGRAM_GRA
         If COM_LINE = "KEN" Then
-            Me.Button1.Visible = True
+            Me.KEY_QUIT.Visible = True
         End If
         If NEXTPC Then
             Me.Label2.Text = "NextDrCloud" & Chr(13) & Chr(10) & "「新規患者」ボタンを押してください"
@@ -111,7 +111,7 @@ Public Class RETFM
     ''' End stops the whole process at once without running the usual close events; the button is
     ''' visible only when COM_LINE is "KEN".
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub KEY_QUIT_Click(sender As Object, e As EventArgs) Handles KEY_QUIT.Click
         End
     End Sub
 

@@ -24,7 +24,7 @@ Partial Class TOPFM
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(TOPFM))
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.KEY_UPDATE = New System.Windows.Forms.Button()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.KEY_END = New System.Windows.Forms.Button()
         Me.KEY_HOSP = New System.Windows.Forms.Button()
@@ -32,15 +32,15 @@ Partial Class TOPFM
         Me.KEY_POP = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'Button1
+        'KEY_UPDATE
         '
-        Me.Button1.BackColor = System.Drawing.SystemColors.Control
-        Me.Button1.Location = New System.Drawing.Point(164, 8)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(52, 26)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "更新"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.KEY_UPDATE.BackColor = System.Drawing.SystemColors.Control
+        Me.KEY_UPDATE.Location = New System.Drawing.Point(164, 8)
+        Me.KEY_UPDATE.Name = "KEY_UPDATE"
+        Me.KEY_UPDATE.Size = New System.Drawing.Size(52, 26)
+        Me.KEY_UPDATE.TabIndex = 0
+        Me.KEY_UPDATE.Text = "更新"
+        Me.KEY_UPDATE.UseVisualStyleBackColor = False
         '
         'Timer1
         '
@@ -99,7 +99,7 @@ Partial Class TOPFM
         Me.Controls.Add(Me.KEY_HOSP)
         Me.Controls.Add(Me.KEY_KEN)
         Me.Controls.Add(Me.KEY_END)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.KEY_UPDATE)
         Me.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.HelpButton = True
@@ -113,7 +113,7 @@ Partial Class TOPFM
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents KEY_UPDATE As System.Windows.Forms.Button
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents KEY_END As System.Windows.Forms.Button
     Friend WithEvents KEY_HOSP As System.Windows.Forms.Button

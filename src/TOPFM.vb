@@ -174,7 +174,7 @@ Public Class TOPFM
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub KEY_UPDATE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KEY_UPDATE.Click
         Dim knshu As Integer
         Dim seqpath As String
         Dim seqdir() As String
@@ -639,7 +639,7 @@ L0:
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KEY_POP.Click
+    Private Sub KEY_POP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KEY_POP.Click
         Timer1.Enabled = False
 
         POPFM.ShowDialog()

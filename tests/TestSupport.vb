@@ -145,7 +145,7 @@ Friend Module TestSupport
 
     ''' <summary>Polls once through the toolbar's 更新 and hands each window that opens to HANDLE.</summary>
     Public Function Poll(ByVal HANDLE As Action(Of Form)) As List(Of Form)
-        Return Answer(Sub() Forms.TOPFM.Button1.PerformClick(), HANDLE)
+        Return Answer(Sub() Forms.TOPFM.KEY_UPDATE.PerformClick(), HANDLE)
     End Function
 
     ''' <summary>A copy of the built program in a new folder, with OQS_Shikaku.INI for this PC when INI.</summary>

@@ -11,7 +11,7 @@ Public Class ToolbarTests
             Assert.True(Forms.TOPFM.KEY_KEN.Enabled And Forms.TOPFM.KEY_POP.Enabled)
             Dim ANS = Path.Combine(W, "RES", "OQSsiquc01res_20000000000000000000.XML")
             File.WriteAllText(ANS, "<XmlMsg/>")
-            Dim SEEN = Answer(Sub() Forms.TOPFM.Button1.PerformClick(), Sub(F) CloseIt(F))
+            Dim SEEN = Answer(Sub() Forms.TOPFM.KEY_UPDATE.PerformClick(), Sub(F) CloseIt(F))
             Assert.Empty(SEEN)
             Assert.False(File.Exists(ANS))
             Assert.Equal("ＳＨＩＫＡＫＵ : Version 2.00", Forms.TOPFM.Text)
@@ -39,7 +39,7 @@ Public Class ToolbarTests
         StopHost()
         Forms.TOPFM.Show()
         Try
-            Dim SEEN = Answer(Sub() Forms.TOPFM.Button1.PerformClick(), Sub(F) CloseIt(F, DialogResult.No))
+            Dim SEEN = Answer(Sub() Forms.TOPFM.KEY_UPDATE.PerformClick(), Sub(F) CloseIt(F, DialogResult.No))
             Assert.Single(SEEN)
             Assert.Contains("終了しますか", BoxText(SEEN(0)))
             Assert.True(Forms.TOPFM.Visible)
@@ -57,7 +57,7 @@ Public Class ToolbarTests
         Forms.TOPFM.Show()
         Try
             Dim SHOWN As String = ""
-            Dim SEEN = Answer(Sub() Forms.TOPFM.Button1.PerformClick(), Sub(F)
+            Dim SEEN = Answer(Sub() Forms.TOPFM.KEY_UPDATE.PerformClick(), Sub(F)
                                                                             SHOWN = CType(F, ERRSB).PT_ERRSTR.Text
                                                                             CType(F, ERRSB).KEY_END.PerformClick()
                                                                         End Sub)
@@ -80,13 +80,13 @@ Public Class ToolbarTests
             ' The initial request still waits: the notice shows.
             COUNT()
             File.WriteAllText(Path.Combine(W, "RES", "OQSsiquc01req_1.ERR"), "E1")
-            Answer(Sub() Forms.TOPFM.Button1.PerformClick(), Sub(F) CloseIt(F))
+            Answer(Sub() Forms.TOPFM.KEY_UPDATE.PerformClick(), Sub(F) CloseIt(F))
             Assert.False(File.Exists(Path.Combine(W, "RES", "OQSsiquc01req_1.ERR")))
             Assert.Equal(1, NOTICES)
             ' Nothing waits: no notice.
             File.Delete(Directory.GetFiles(Path.Combine(W, "REQ"))(0))
             COUNT()
-            Forms.TOPFM.Button1.PerformClick()
+            Forms.TOPFM.KEY_UPDATE.PerformClick()
             Assert.Equal(1, NOTICES)
         Finally
             Forms.TOPFM.Dispose()
@@ -144,8 +144,8 @@ Public Class ToolbarTests
         Try
             Assert.True(Forms.ACFM.Visible)
             Dim ENDBUTTON As Boolean = False
-            Dim SEEN = Answer(Sub() Forms.TOPFM.Button1.PerformClick(), Sub(F)
-                                                                            ENDBUTTON = CType(F, ERRSB).Button1.Visible
+            Dim SEEN = Answer(Sub() Forms.TOPFM.KEY_UPDATE.PerformClick(), Sub(F)
+                                                                            ENDBUTTON = CType(F, ERRSB).KEY_QUIT.Visible
                                                                             CloseIt(F)
                                                                         End Sub)
             Assert.Single(SEEN)
