@@ -420,12 +420,12 @@ Public Class TOPFM
                             ' the patient by 患者番号, then name/birth date/sex only, which adds a new
                             ' 保険 row. Any result above 100000 counts as found.
                             If PMC_KART_ID = 0 And HOKEN_COD = 1 Then
-                                Dim REI_KARUT As Integer = XML_FIL_NEIBO(ACFM.KD_BCOD.Text, ACFM.KD_KIGOCB.Text, ACFM.KD_KIGOBAN.Text, ACFM.KD_EDABAN.Text, ACFM.TX_BASDEY.Text, ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text)
+                                Dim REI_KARUT As Integer = XML_FIL_MEIBO(ACFM.KD_BCOD.Text, ACFM.KD_KIGOCB.Text, ACFM.KD_KIGOBAN.Text, ACFM.KD_EDABAN.Text, ACFM.TX_BASDEY.Text, ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text)
                                 If REI_KARUT = 0 Then
                                     REI_KARUT = XML_FIL_KARUT(ACFM.KD_BCOD.Text, ACFM.KD_KIGOCB.Text, ACFM.KD_KIGOBAN.Text, ACFM.KD_EDABAN.Text, ACFM.TX_BASDEY.Text, ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text)
                                 End If
                                 If REI_KARUT = 0 Then
-                                    REI_KARUT = XML_FIL_NEIBO_FUK(ACFM.KD_BCOD.Text, ACFM.KD_KIGOCB.Text, ACFM.KD_KIGOBAN.Text, ACFM.KD_EDABAN.Text, ACFM.TX_BASDEY.Text, ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text, ACFM.TX_OMCB.Text)
+                                    REI_KARUT = XML_FIL_MEIBO_FUK(ACFM.KD_BCOD.Text, ACFM.KD_KIGOCB.Text, ACFM.KD_KIGOBAN.Text, ACFM.KD_EDABAN.Text, ACFM.TX_BASDEY.Text, ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text, ACFM.TX_OMCB.Text)
                                     If REI_KARUT > 100000 Then
                                         ACFM.PT_ERRSTR.Text = "* 複数保険登録しました。名簿の確認をお願いします。  * " & ACFM.PT_ERRSTR.Text
                                     End If
@@ -455,7 +455,7 @@ Public Class TOPFM
                             Else
                                 If PMC_KART_ID >= 100100 And HOKEN_COD = 1 Then
                                     PMC_MOTO_ID = PMC_KART_ID \ 100
-                                    LOAD_MAIBO(PMC_MOTO_ID, PMC_KART_ID)
+                                    LOAD_MEIBO(PMC_MOTO_ID, PMC_KART_ID)
                                     GRAFM.ShowDialog()
                                     GRAFM.Dispose()
                                     If FILEARU(XML_NAME) = True Then
@@ -509,7 +509,7 @@ L0:
     ''' Loads the patient (名簿) and the given card (保険) into the PMC_ fields for GRAFM. Rows(0)
     ''' throws if either query returns no row.
     ''' </summary>
-    Private Sub LOAD_MAIBO(MOTOID As Integer, KARUID As Integer)
+    Private Sub LOAD_MEIBO(MOTOID As Integer, KARUID As Integer)
 
         ' The key is opened and closed inside the same batch, so DecryptByKey in the SELECT can
         ' read it.
@@ -699,7 +699,7 @@ L0:
     ''' no wildcards, so it compares as equality unless a value itself holds % or _. An empty 保険記号
     ''' is left out of the filter.
     ''' </summary>
-    Public Function XML_FIL_NEIBO(ByVal C_CDKGO_0 As String, ByVal C_CDKGO_1 As String, ByVal C_CDKGO_2 As String, ByVal C_BNCDL_0 As String, ByVal C_BASDEY As String, ByVal NAM As String) As Integer
+    Public Function XML_FIL_MEIBO(ByVal C_CDKGO_0 As String, ByVal C_CDKGO_1 As String, ByVal C_CDKGO_2 As String, ByVal C_BNCDL_0 As String, ByVal C_BASDEY As String, ByVal NAM As String) As Integer
         Dim RET_ID As Integer = 0
 
         SQLBUF = "SELECT 名簿.患者番号,名簿.カルテ番号,名簿.患者ＩＤ,名簿.保険枚数,氏名,フリガナ,生年月日, LEFT(性別,3) AS 性別"
@@ -736,7 +736,7 @@ L0:
             Return (RET_ID)
         End If
 
-        XML_FIL_NEIBO = DATEAC_dSet.Tables("名簿").Rows(0).Item(1).ToString
+        XML_FIL_MEIBO = DATEAC_dSet.Tables("名簿").Rows(0).Item(1).ToString
 
         Exit Function
 L0:
@@ -802,7 +802,7 @@ L0:
     ''' 保険 row and makes it current. It returns the new カルテ番号, or 0 on no match, several matches, or
     ''' an error.
     ''' </summary>
-    Public Function XML_FIL_NEIBO_FUK(ByVal C_CDKGO_0 As String, ByVal C_CDKGO_1 As String, ByVal C_CDKGO_2 As String, ByVal C_BNCDL_0 As String, ByVal C_BASDEY As String, ByVal NAM As String, ByVal OME As String) As Integer
+    Public Function XML_FIL_MEIBO_FUK(ByVal C_CDKGO_0 As String, ByVal C_CDKGO_1 As String, ByVal C_CDKGO_2 As String, ByVal C_BNCDL_0 As String, ByVal C_BASDEY As String, ByVal NAM As String, ByVal OME As String) As Integer
         Dim RET_ID As Integer = 0
 
         SQLBUF = "SELECT 名簿.患者番号,名簿.カルテ番号,名簿.患者ＩＤ,名簿.保険枚数,氏名,フリガナ,生年月日, LEFT(性別,3) AS 性別"
