@@ -208,10 +208,7 @@ Partial Public Class ACFM
 
     End Sub
 
-    ''' <summary>
-    ''' The INI_NAME parameter hides the field of the same name, so the field is not changed here.
-    ''' </summary>
-    Public Function XML_FIL_LOAD(ByVal TYP As Integer, ByVal INI_NAME As String) As String      'iniローデング
+    Public Function XML_FIL_LOAD(ByVal TYP As Integer, ByVal XML_FILE As String) As String      'iniローデング
 
         Dim DOCXML As XmlDocument
         Dim NODEXML As XmlElement
@@ -227,13 +224,13 @@ Partial Public Class ACFM
         FUTAGO_LST_XML = 0
         NAMELST.Items.Clear()
 
-        If FILEARU(INI_NAME) = True Then                                'マスターファイルあるか調査
+        If FILEARU(XML_FILE) = True Then                                'マスターファイルあるか調査
             'マスターファイルがあるとき
 
             '.ｘｍｌファイルの読み込み
             DOCXML = New XmlDocument
             ' A malformed file throws here, and nothing in this method catches it.
-            DOCXML.Load(INI_NAME)
+            DOCXML.Load(XML_FILE)
             NODEXML = DOCXML.DocumentElement
 
             'TreeViewコントールの作成

@@ -409,15 +409,15 @@ Partial Public Class ACFM
     ' オンコードマスタの読込み関数
     '------------------------------------------------------------------
     Function HENSU_PRT_ID(ByVal ICOD As String, ByVal HENSU As String) As String
-        Dim BBB As Integer
+        Dim ID_IDX As Integer
         ' FindString matches from the start of the item. The trailing "|" keeps value 1 from
         ' matching an item for 10. Items are "code|value|label" and the label is returned. No
         ' match gives an empty string.
-        BBB = LST_ID.FindString(ICOD + "|" + HENSU + "|")
-        If BBB < 0 Then
+        ID_IDX = LST_ID.FindString(ICOD + "|" + HENSU + "|")
+        If ID_IDX < 0 Then
             HENSU_PRT_ID = ""
         Else
-            HENSU_PRT_ID = Split(LST_ID.Items(BBB).ToString, "|")(2)
+            HENSU_PRT_ID = Split(LST_ID.Items(ID_IDX).ToString, "|")(2)
         End If
     End Function
     '------------------------------------------------------------------
@@ -425,26 +425,26 @@ Partial Public Class ACFM
     '------------------------------------------------------------------
     Function HENSU_PRT_TAG(ByVal HENSU As String) As String
 
-        Dim BBB As Integer
+        Dim TAG_IDX As Integer
         Dim HSU As String
 
         ' The trailing "|" stops tag 103 matching 1030. LST_TAG items map the tag to an element
         ' name in the third field, and LST_MXL items hold "element|text", so the element prefix is
         ' removed to leave the text.
         HENSU = HENSU + "|"
-        BBB = LST_TAG.FindString(HENSU)
-        If BBB < 0 Then
+        TAG_IDX = LST_TAG.FindString(HENSU)
+        If TAG_IDX < 0 Then
             HENSU_PRT_TAG = ""
         Else
-            HSU = Split(LST_TAG.Items(BBB).ToString, "|")(2) + "|"
+            HSU = Split(LST_TAG.Items(TAG_IDX).ToString, "|")(2) + "|"
 
-            Dim BBBX As Integer
+            Dim VAL_IDX As Integer
             ' タグの存在を知らせるだけ
-            BBBX = LST_MXL.FindString(HSU)
-            If BBBX < 0 Then
+            VAL_IDX = LST_MXL.FindString(HSU)
+            If VAL_IDX < 0 Then
                 HENSU_PRT_TAG = ""
             Else
-                HENSU_PRT_TAG = Replace(LST_MXL.Items(BBBX).ToString, HSU, "")
+                HENSU_PRT_TAG = Replace(LST_MXL.Items(VAL_IDX).ToString, HSU, "")
             End If
         End If
     End Function
@@ -453,23 +453,23 @@ Partial Public Class ACFM
     '------------------------------------------------------------------
     Function HENSU_PRT_TAG_TOK(ByVal HENSU As String, ByVal LST As ListBox) As String
 
-        Dim BBB As Integer
+        Dim TAG_IDX As Integer
         Dim HSU As String
 
         HENSU = HENSU + "|"
-        BBB = LST_TAG.FindString(HENSU)
-        If BBB < 0 Then
+        TAG_IDX = LST_TAG.FindString(HENSU)
+        If TAG_IDX < 0 Then
             HENSU_PRT_TAG_TOK = ""
         Else
-            HSU = Split(LST_TAG.Items(BBB).ToString, "|")(2) + "|"
+            HSU = Split(LST_TAG.Items(TAG_IDX).ToString, "|")(2) + "|"
 
-            Dim BBBX As Integer
+            Dim VAL_IDX As Integer
             ' タグの存在を知らせるだけ
-            BBBX = LST.FindString(HSU)
-            If BBBX < 0 Then
+            VAL_IDX = LST.FindString(HSU)
+            If VAL_IDX < 0 Then
                 HENSU_PRT_TAG_TOK = ""
             Else
-                HENSU_PRT_TAG_TOK = Replace(LST.Items(BBBX).ToString, HSU, "")
+                HENSU_PRT_TAG_TOK = Replace(LST.Items(VAL_IDX).ToString, HSU, "")
             End If
         End If
     End Function
@@ -650,13 +650,13 @@ Partial Public Class ACFM
         '------------------------------------------------------------------------------------
         '   2012/02/09 OQSファイルのＤＡＴ生成
         '------------------------------------------------------------------------------------
-        Dim NXXX As Integer = InStr(TOPFM.XML_NAME, "_")
+        Dim CPOS As Integer = InStr(TOPFM.XML_NAME, "_")
         ' Uses the text after the first "_" without its last four characters: "A_B.xml" gives
         ' "OQS_B.DAT". With no "_", the whole name is used. A name shorter than four characters
         ' after the "_" makes Left fail.
-        Dim NHANK As String = Microsoft.VisualBasic.Right(TOPFM.XML_NAME, Len(TOPFM.XML_NAME) - NXXX)
-        NHANK = Microsoft.VisualBasic.Left(NHANK, Len(NHANK) - 4)
-        Dim OQSLUTNAME As String = "OQS_" + NHANK + ".DAT"
+        Dim OQS_ID As String = Microsoft.VisualBasic.Right(TOPFM.XML_NAME, Len(TOPFM.XML_NAME) - CPOS)
+        OQS_ID = Microsoft.VisualBasic.Left(OQS_ID, Len(OQS_ID) - 4)
+        Dim OQSLUTNAME As String = "OQS_" + OQS_ID + ".DAT"
 
         STRETC = VBASIC.SINK_FIL_SAVE(START.OQS_LUT_DAT + OQSLUTNAME, STRUT)
         Return STRETC

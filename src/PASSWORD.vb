@@ -9,12 +9,12 @@ Public Class PASSWORD
     Dim KEYNAME As String = "Software\MEDServer\Open"
 
     Private Sub PASSWORD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim AAA As String
+        Dim KEYTAIL As String
         Me.Text = Me.Text & " [ " & START.PROGRAM_GRA & " ]"
         START.SERVER_GO_TYPE = ""
 
-        AAA = ""
-        If START.PC_KATA = "子" Then AAA = "CL"
+        KEYTAIL = ""
+        If START.PC_KATA = "子" Then KEYTAIL = "CL"
 
         If START.NEXTPC Then
             KEYNAME = "Software\NextDrCloud\Open"
@@ -27,7 +27,7 @@ Public Class PASSWORD
             Me.Height = 160
         End If
 
-        Dim REG = Registry.CurrentUser.OpenSubKey(KEYNAME & AAA, False)
+        Dim REG = Registry.CurrentUser.OpenSubKey(KEYNAME & KEYTAIL, False)
         If REG Is Nothing Then
             START.SERVER_NAME = START.PCNAME & "\SQLEXPRESS"
             START.SERVER_LOGU = ""
@@ -91,10 +91,10 @@ Public Class PASSWORD
 
         If Not ((PASCHK.Checked = False And SVERTX00.Text = START.SERVER_NAME And SVERTX01.Text = START.SERVER_LOGU And PASCHK.Checked = START.SERVER_PUSH)) Then
             If SVERTX00.Text & ":" & SVERTX01.Text & ":" & SVERTX02.Text & ":" & PASCHK.Checked <> START.SERVER_NAME & ":" & START.SERVER_LOGU & ":" & START.SERVER_PASS & ":" & START.SERVER_PUSH Then
-                Dim AAA As String
-                AAA = ""
-                If START.PC_KATA = "子" Then AAA = "CL"
-                Dim REG = Registry.CurrentUser.CreateSubKey(KEYNAME & AAA)
+                Dim KEYTAIL As String
+                KEYTAIL = ""
+                If START.PC_KATA = "子" Then KEYTAIL = "CL"
+                Dim REG = Registry.CurrentUser.CreateSubKey(KEYNAME & KEYTAIL)
                 START.SERVER_NAME = SVERTX00.Text
                 START.SERVER_LOGU = SVERTX01.Text
                 START.SERVER_PASS = SVERTX02.Text

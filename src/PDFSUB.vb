@@ -250,7 +250,7 @@ Public Class PDFSUB
         ' buttons breaks this or makes CInt throw.
         Dim LFKAS As Integer = CInt(Microsoft.VisualBasic.Right(CType(sender, System.Windows.Forms.Button).Name, 2))
         If FMOK <> 1 Then Exit Sub
-        Dim yyyokku As Integer = 0
+        Dim SELROW As Integer = 0
         Dim BUF As String = ""
         Dim MBUF As String = ""
         Dim INDX As Integer = 0
@@ -260,10 +260,10 @@ Public Class PDFSUB
             If TOKUVEW.Items.Count = 0 Or TOKUVEW.SelectedIndices.Count = 0 Then
                 Exit Sub
             End If
-            yyyokku = TOKUVEW.SelectedIndices.Item(0)
+            SELROW = TOKUVEW.SelectedIndices.Item(0)
             '押されたファイルを呼ぶ
             '（新しい順から）
-            INDX = ACFM.FXTLST.Items.Count - yyyokku - 1
+            INDX = ACFM.FXTLST.Items.Count - SELROW - 1
             KARIMOJI = ACFM.FXTLST.Items(INDX).ToString
             STRCEL = Split(KARIMOJI, "|")
             BUF = STRCEL(1)
@@ -272,10 +272,10 @@ Public Class PDFSUB
             If YAKUVEW.Items.Count = 0 Or YAKUVEW.SelectedIndices.Count = 0 Then
                 Exit Sub
             End If
-            yyyokku = YAKUVEW.SelectedIndices.Item(0)
+            SELROW = YAKUVEW.SelectedIndices.Item(0)
             '押されたファイルを呼ぶ
             '（新しい順から）
-            INDX = ACFM.FXYLST.Items.Count - yyyokku - 1
+            INDX = ACFM.FXYLST.Items.Count - SELROW - 1
             KARIMOJI = ACFM.FXYLST.Items(INDX).ToString
             STRCEL = Split(KARIMOJI, "|")
             BUF = STRCEL(1)
@@ -304,13 +304,13 @@ LOOP_END:
                 If CHK < 0 Then
                     ' The full entry string is stored, which is what LIST_CHK matches against.
                     ACFM.TOKULST3.Items.Add(KARIMOJI)
-                    TOKUVEW.Items(yyyokku).SubItems(2).Text = "○"
+                    TOKUVEW.Items(SELROW).SubItems(2).Text = "○"
                 End If
             Else
                 CHK = ACFM.YAKULST3.FindStringExact(KARIMOJI)
                 If CHK < 0 Then
                     ACFM.YAKULST3.Items.Add(KARIMOJI)
-                    YAKUVEW.Items(yyyokku).SubItems(2).Text = "○"
+                    YAKUVEW.Items(SELROW).SubItems(2).Text = "○"
                 End If
             End If
         End If
@@ -328,33 +328,33 @@ LOOP_END:
         ' The list number comes from the button name, as in KEY_LOAD_Click.
         Dim LFKAS As Integer = CInt(Microsoft.VisualBasic.Right(CType(sender, System.Windows.Forms.Button).Name, 2))
         If FMOK <> 1 Then Exit Sub
-        Dim yyyokku As Integer = 0
+        Dim SELROW As Integer = 0
         Dim INDX As Integer = 0
         Dim MBUF As String = ""
         If LFKAS = 0 Then
             If TOKUVEW.Items.Count = 0 Or TOKUVEW.SelectedIndices.Count = 0 Then
                 Exit Sub
             End If
-            yyyokku = TOKUVEW.SelectedIndices.Item(0)
+            SELROW = TOKUVEW.SelectedIndices.Item(0)
             '押されたファイルを呼ぶ
             '（新しい順から）
-            INDX = ACFM.FXTLST.Items.Count - yyyokku - 1
+            INDX = ACFM.FXTLST.Items.Count - SELROW - 1
             KARIMOJI = ACFM.FXTLST.Items(INDX).ToString
             STRCEL = Split(KARIMOJI, "|")
             MBUF = STRCEL(1)
-            BUF = "[ " & TOKUVEW.Items(yyyokku).SubItems(0).Text & " ] 健診ファイル"
+            BUF = "[ " & TOKUVEW.Items(SELROW).SubItems(0).Text & " ] 健診ファイル"
         Else
             If YAKUVEW.Items.Count = 0 Or YAKUVEW.SelectedIndices.Count = 0 Then
                 Exit Sub
             End If
-            yyyokku = YAKUVEW.SelectedIndices.Item(0)
+            SELROW = YAKUVEW.SelectedIndices.Item(0)
             '押されたファイルを呼ぶ
             '（新しい順から）
-            INDX = ACFM.FXYLST.Items.Count - yyyokku - 1
+            INDX = ACFM.FXYLST.Items.Count - SELROW - 1
             KARIMOJI = ACFM.FXYLST.Items(INDX).ToString
             STRCEL = Split(KARIMOJI, "|")
             MBUF = STRCEL(1)
-            BUF = "[ " & YAKUVEW.Items(yyyokku).SubItems(0).Text & " ] 薬情ファイル"
+            BUF = "[ " & YAKUVEW.Items(SELROW).SubItems(0).Text & " ] 薬情ファイル"
         End If
 
         If FILEARU(MBUF) = True Then

@@ -184,7 +184,7 @@ Public Class TOPFM
         knshu = 0
         seqpath = OQS_LUT_REQ
         seqdir = System.IO.Directory.GetFiles(seqpath, "*req_*.XML", System.IO.SearchOption.TopDirectoryOnly)
-        For Each Folder As String In seqdir
+        For Each FNAME As String In seqdir
             knshu = knshu + 1
         Next
         ' DoEvents lets MSGFM paint before Sleep blocks the UI thread for 2 seconds.
@@ -211,15 +211,11 @@ Public Class TOPFM
             If NEXTPC = True Then
                 If System.Diagnostics.Process.GetProcessesByName("NextDrCloud").Count = 0 And System.Diagnostics.Process.GetProcessesByName("NextDrCloud-sikaku").Count = 0 Then
                     SIKAKU_END = 1
-                    Dim ifrm As Windows.Forms.Form
-                    ifrm = ACFM
                     Me.Close()
                 End If
             Else
                 If System.Diagnostics.Process.GetProcessesByName("MEDServer").Count = 0 Then
                     SIKAKU_END = 1
-                    Dim ifrm As Windows.Forms.Form
-                    ifrm = ACFM
                     Me.Close()
                 End If
             End If
@@ -227,7 +223,6 @@ Public Class TOPFM
 
         Dim seqpath As String
         Dim seqdir() As String
-        Dim iidir As String
 
         If System.IO.Directory.Exists(OQS_LUT_RES) Then
             If OQSFLG = 1 Or OQSFLG = 3 Then
@@ -235,8 +230,8 @@ Public Class TOPFM
                 ' Result files from both folders are queued in XMLFLST, but only Items(0) is
                 ' processed per pass.
                 seqdir = System.IO.Directory.GetFiles(seqpath, "OQSsiquc01res_*.XML", System.IO.SearchOption.TopDirectoryOnly)
-                For Each Folder As String In seqdir
-                    ACFM.XMLFLST.Items.Add(Folder)
+                For Each FNAME As String In seqdir
+                    ACFM.XMLFLST.Items.Add(FNAME)
                 Next
 
                 seqpath = OQS_LUT_RES
@@ -244,25 +239,25 @@ Public Class TOPFM
                 ' Only the first .ERR file per folder is handled per pass. ERR_FILE_PRINT deletes
                 ' it, so the next one comes on a later tick. A handled error file also skips the
                 ' XML step this pass.
-                For Each Folder As String In seqdir
-                    XML_NAME = Folder
-                    XMLERRFILE = Folder
-                    ERR_FILE_PRINT(Folder)
+                For Each FNAME As String In seqdir
+                    XML_NAME = FNAME
+                    XMLERRFILE = FNAME
+                    ERR_FILE_PRINT(FNAME)
                     Exit For
                 Next
 
                 seqpath = OQS_LUT_KAO
                 seqdir = System.IO.Directory.GetFiles(seqpath, "OQSsiquc01res_*.XML", System.IO.SearchOption.TopDirectoryOnly)
-                For Each Folder As String In seqdir
-                    ACFM.XMLFLST.Items.Add(Folder)
+                For Each FNAME As String In seqdir
+                    ACFM.XMLFLST.Items.Add(FNAME)
                 Next
 
                 seqpath = OQS_LUT_KAO
                 seqdir = System.IO.Directory.GetFiles(seqpath, "OQSsiquc01req_*.ERR", System.IO.SearchOption.TopDirectoryOnly)
-                For Each Folder As String In seqdir
-                    XML_NAME = Folder
-                    XMLERRFILE = Folder
-                    ERR_FILE_PRINT(Folder)
+                For Each FNAME As String In seqdir
+                    XML_NAME = FNAME
+                    XMLERRFILE = FNAME
+                    ERR_FILE_PRINT(FNAME)
                     Exit For
                 Next
             End If
@@ -273,59 +268,51 @@ Public Class TOPFM
                 If PDFSUB.FMOK = 1 Then
                     seqpath = OQS_LUT_RES
                     seqdir = System.IO.Directory.GetFiles(seqpath, "TKKsiquc01res_*.pdf", System.IO.SearchOption.TopDirectoryOnly)
-                    For Each Folder As String In seqdir
-                        iidir = Folder
+                    For Each FNAME As String In seqdir
                         TOKULST_KAS = TOKULST_KAS + 1
                     Next
 
                     seqpath = OQS_LUT_RES
                     seqdir = System.IO.Directory.GetFiles(seqpath, "YZKsiquc01res_*.pdf", System.IO.SearchOption.TopDirectoryOnly)
-                    For Each Folder As String In seqdir
-                        iidir = Folder
+                    For Each FNAME As String In seqdir
                         YAKULST_KAS = YAKULST_KAS + 1
                     Next
 
                     seqpath = OQS_LUT_KAO
                     seqdir = System.IO.Directory.GetFiles(seqpath, "TKKsiquc01res_*.pdf", System.IO.SearchOption.TopDirectoryOnly)
-                    For Each Folder As String In seqdir
-                        iidir = Folder
+                    For Each FNAME As String In seqdir
                         TOKULST_KAS = TOKULST_KAS + 1
                     Next
 
                     seqpath = OQS_LUT_KAO
                     seqdir = System.IO.Directory.GetFiles(seqpath, "YZKsiquc01res_*.pdf", System.IO.SearchOption.TopDirectoryOnly)
-                    For Each Folder As String In seqdir
-                        iidir = Folder
+                    For Each FNAME As String In seqdir
                         YAKULST_KAS = YAKULST_KAS + 1
                     Next
 
                     If PDFSUB.PDFCHK.Checked = False Then
                         seqpath = OQS_LUT_RES
                         seqdir = System.IO.Directory.GetFiles(seqpath, "TKKsiquc01res_*.xml", System.IO.SearchOption.TopDirectoryOnly)
-                        For Each Folder As String In seqdir
-                            iidir = Folder
-                            TOKULST_KAS = TOKULST_KAS + 1
+                        For Each FNAME As String In seqdir
+                                TOKULST_KAS = TOKULST_KAS + 1
                         Next
 
                         seqpath = OQS_LUT_RES
                         seqdir = System.IO.Directory.GetFiles(seqpath, "YZKsiquc01res_*.xml", System.IO.SearchOption.TopDirectoryOnly)
-                        For Each Folder As String In seqdir
-                            iidir = Folder
-                            YAKULST_KAS = YAKULST_KAS + 1
+                        For Each FNAME As String In seqdir
+                                YAKULST_KAS = YAKULST_KAS + 1
                         Next
 
                         seqpath = OQS_LUT_KAO
                         seqdir = System.IO.Directory.GetFiles(seqpath, "TKKsiquc01res_*.xml", System.IO.SearchOption.TopDirectoryOnly)
-                        For Each Folder As String In seqdir
-                            iidir = Folder
-                            TOKULST_KAS = TOKULST_KAS + 1
+                        For Each FNAME As String In seqdir
+                                TOKULST_KAS = TOKULST_KAS + 1
                         Next
 
                         seqpath = OQS_LUT_KAO
                         seqdir = System.IO.Directory.GetFiles(seqpath, "YZKsiquc01res_*.xml", System.IO.SearchOption.TopDirectoryOnly)
-                        For Each Folder As String In seqdir
-                            iidir = Folder
-                            YAKULST_KAS = YAKULST_KAS + 1
+                        For Each FNAME As String In seqdir
+                                YAKULST_KAS = YAKULST_KAS + 1
                         Next
 
                     End If
