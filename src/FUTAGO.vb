@@ -104,8 +104,7 @@ Public Class FUTAGO
     Private Sub KEY_OK_Click(sender As Object, e As EventArgs) Handles KEY_OK.Click
         Dim upname As String = "H"
         ' With no rows, CurrentCell is Nothing.
-        Dim wbuf As String = BGRD(2, BGRD.CurrentCell.RowIndex).Value
-        ACFM.KD_EDABAN.Text = wbuf
+        ACFM.KD_EDABAN.Text = BGRD(2, BGRD.CurrentCell.RowIndex).Value
         Dim fkbuf As String = ""
         ' Blank or non-numeric FLG_KIN gives Val 0, so it is sent as "0".
         If Val(ACFM.FLG_KIN.Text) = 1 Then
@@ -113,9 +112,6 @@ Public Class FUTAGO
         Else
             fkbuf = "0"
         End If
-        KARIMOJI = TOPFM.XML_NAME
-
-        Dim KANJ2 As String = Microsoft.VisualBasic.Strings.Left(Microsoft.VisualBasic.Strings.Right(KARIMOJI, 24), 20)
         Dim KANJN As String
         Dim KBAN As String
         Dim BCD As String

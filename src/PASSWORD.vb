@@ -48,9 +48,6 @@ Public Class PASSWORD
         SVERTX02.Text = START.SERVER_PASS
         PASCHK.Checked = START.SERVER_PUSH
 
-        If START.COM_LINE = "KEN" Then
-        End If
-
     End Sub
     Private Sub KEY_END_Click(sender As Object, e As EventArgs) Handles KEY_END.Click
 
@@ -131,7 +128,7 @@ Public Class PASSWORD
     End Sub
 
     Private Sub SVERTX00_KeyPress(sender As Object, e As KeyPressEventArgs) Handles SVERTX00.KeyPress, SVERTX01.KeyPress, SVERTX02.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If CType(sender, TextBox).Name = "SVERTX00" Then SVERTX01.Focus()
             If CType(sender, TextBox).Name = "SVERTX01" Then SVERTX02.Focus()
             If CType(sender, TextBox).Name = "SVERTX02" Then KEY_OK.Focus()

@@ -321,7 +321,6 @@ LOOP_END:
     End Sub
     Private Sub PDFCHK_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles PDFCHK.CheckedChanged
         LIST_CHK("全")
-        Exit Sub
     End Sub
 
     Private Sub KEY_DEL00_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KEY_DEL00.Click, KEY_DEL01.Click

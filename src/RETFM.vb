@@ -7,15 +7,13 @@ Public Class RETFM
             Me.KEY_QUIT.Visible = True
         End If
         If NEXTPC Then
-            Me.Label2.Text = "NextDrCloud" & Chr(13) & Chr(10) & "「新規患者」ボタンを押してください"
+            Me.Label2.Text = "NextDrCloud" & vbCrLf & "「新規患者」ボタンを押してください"
         End If
 
         'オンライン資格
         Me.LB_NAME.Text = ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text
         Me.LB_FURI.Text = ACFM.TX_FURI00.Text & "　" & ACFM.TX_FURI01.Text
         Me.ARULB2.Text = " ○ " & TOPFM.HOKEN_CRT & ACFM.PT_RETSTR.Text
-        Me.LB_NAME.Text = ACFM.TX_NAME00.Text & "　" & ACFM.TX_NAME01.Text
-        Me.LB_FURI.Text = ACFM.TX_FURI00.Text & "　" & ACFM.TX_FURI01.Text
         Me.LB_HO0.Text = ACFM.KD_BCOD2.Text
         Me.LB_HO1.Text = StrConv(ACFM.KD_KIGOCB.Text, VbStrConv.Wide, 0)
         Me.LB_HO2.Text = StrConv(ACFM.KD_KIGOBAN.Text, VbStrConv.Wide, 0)
@@ -78,28 +76,26 @@ Public Class RETFM
             End If
         End If
 
-        If 1 Then
-            Me.Text = Me.Text & " [ " & ACFM.PT_SYUBT.Text & " ]"
-            Me.ARUTYLB.Text = ""
-            Me.ARUTYLB.BackColor = Me.ARULB2.BackColor
-            If ACFM.PT_SYU = 1 Then
-                Dim STR1 As String = "健診"
-                If ACFM.PT_SYU_KEN = 1 Then
-                    STR1 = STR1 & "○"
-                Else
-                    STR1 = STR1 & "×"
-                End If
-                If ACFM.PT_SYU_SIN = 1 Then
-                    STR1 = STR1 & "　診療薬○"
-                Else
-                    If ACFM.PT_SYU_YAK = 1 Then
-                        STR1 = STR1 & "　薬情○"
-                    Else
-                        STR1 = STR1 & "　薬情×"
-                    End If
-                End If
-                Me.ARUTYLB.Text = STR1
+        Me.Text = Me.Text & " [ " & ACFM.PT_SYUBT.Text & " ]"
+        Me.ARUTYLB.Text = ""
+        Me.ARUTYLB.BackColor = Me.ARULB2.BackColor
+        If ACFM.PT_SYU = 1 Then
+            Dim STR1 As String = "健診"
+            If ACFM.PT_SYU_KEN = 1 Then
+                STR1 = STR1 & "○"
+            Else
+                STR1 = STR1 & "×"
             End If
+            If ACFM.PT_SYU_SIN = 1 Then
+                STR1 = STR1 & "　診療薬○"
+            Else
+                If ACFM.PT_SYU_YAK = 1 Then
+                    STR1 = STR1 & "　薬情○"
+                Else
+                    STR1 = STR1 & "　薬情×"
+                End If
+            End If
+            Me.ARUTYLB.Text = STR1
         End If
     End Sub
 

@@ -93,13 +93,13 @@ Public Class TOPFM
         If COM_LINE = "KEN" Then
             ' In KEN mode ACFM stays visible, and SIKAKU_END = 1 skips the host-process check and
             ' makes closing ask for confirmation.
-            ACFM.Opacity = 100&
+            ACFM.Opacity = 1
             ACFM.Show()
             SIKAKU_END = 1
         Else
             ACFM.ShowInTaskbar = False
             ' Showing then hiding at opacity 0 loads ACFM without it appearing.
-            ACFM.Opacity = 0&
+            ACFM.Opacity = 0
             ACFM.Show()
             ACFM.Hide()
         End If
@@ -762,7 +762,7 @@ L0:
         MOTOAC.Close()
         Me.Cursor = System.Windows.Forms.Cursors.Default
         If DATEAC_dSet.Tables("名簿").Rows.Count < 1 Then
-            Return ("0")
+            Return RET_ID
         End If
         XML_FIL_KARUT = DATEAC_dSet.Tables("名簿").Rows(0).Item(1).ToString
 
@@ -775,7 +775,7 @@ L0:
             Exit Function
         End If
 
-        Return ("0")
+        Return RET_ID
 L0:
 
         MOTOAC.Close()
@@ -994,8 +994,8 @@ L0:
                 BUF = "MED-Serve が終了しました"
             End If
             CHK = MsgBox(BUF & vbNewLine + vbNewLine + "[ SHIKAKU ] も終了しますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, PROGRAM_GRA)
-            ' 6 is MsgBoxResult.Yes. Any other answer keeps the form open.
-            If CHK <> 6 Then e.Cancel = True
+            ' Any other answer keeps the form open.
+            If CHK <> MsgBoxResult.Yes Then e.Cancel = True
         End If
 
     End Sub
