@@ -1,4 +1,4 @@
-''' <summary>The document list (PDFSUB, J12) and the history list (POPFM, J13), opened from the toolbar.</summary>
+''' <summary>The document list (PDFSUB) and the history list (POPFM), opened from the toolbar.</summary>
 Public Class ListTests
 
     Private Function Put(ByVal DIR As String, ByVal NAME As String, ByVal MINUTES As Integer) As String

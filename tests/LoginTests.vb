@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-''' <summary>The server login dialog (PASSWORD, J2) against the SQL Server stand-in.</summary>
+''' <summary>The server login dialog (PASSWORD) against the SQL Server stand-in.</summary>
 Public Class LoginTests
 
     Private Const KEY As String = "Software\MEDServer\OpenCL"

@@ -1,4 +1,4 @@
-''' <summary>Results read through the host's database (the SQL Server stand-in): J5 to J9.</summary>
+''' <summary>Results read through the host's database (the SQL Server stand-in): new and registered people, several on one card, errors and document requests.</summary>
 Public Class ResultTests
     Implements IDisposable
 
@@ -22,7 +22,7 @@ Public Class ResultTests
 
     <Fact>
     Public Sub APersonNotInTheDatabaseIsShownWithTheAddressSplitAndADatFile()
-        PutResult(W, "J5-new-person.XML", "20261215100000000100")
+        PutResult(W, "new-person.XML", "20261215100000000100")
         Dim SHOWN As New List(Of String)
         Dim SEEN = Poll(Sub(F)
                             Dim R = CType(F, RETFM)
@@ -40,12 +40,12 @@ Public Class ResultTests
         Assert.Equal({"01130012", "５６", "７８", "00"}, DAT.Skip(26).Take(4))
         Assert.True(File.Exists(Path.Combine(W, "RES", "OQSsiquc01res-高橋　次郎_20261215100000000100.XML")))
         ' Kana parted by a full-width space is split as well.
-        PutResult(W, "J5-new-person.XML", "20261215100000000200", "タカハシ ジロウ", "タカハシ　ジロウ")
+        PutResult(W, "new-person.XML", "20261215100000000200", "タカハシ ジロウ", "タカハシ　ジロウ")
         Poll(Sub(F) CType(F, RETFM).KEY_END.PerformClick())
         DAT = File.ReadAllText(Path.Combine(W, "DAT", "OQS_20261215100000000200.DAT")).TrimStart(ChrW(&HFEFF)).TrimEnd().Split("|"c)
         Assert.Equal({"タカハシ", "ジロウ"}, DAT.Skip(13).Take(2))
         ' A name holding a character not allowed in file names: still renamed, so not shown again.
-        PutResult(W, "J5-new-person.XML", "20261215100000000300", "<Name>高橋　次郎", "<Name>高橋　次/郎")
+        PutResult(W, "new-person.XML", "20261215100000000300", "<Name>高橋　次郎", "<Name>高橋　次/郎")
         Assert.Single(Poll(Sub(F) CType(F, RETFM).KEY_END.PerformClick()))
         Assert.Empty(Poll(Sub(F) CloseIt(F)))
         Assert.True(File.Exists(Path.Combine(W, "RES", "OQSsiquc01res-高橋　次／郎_20261215100000000300.XML")))
@@ -54,11 +54,11 @@ Public Class ResultTests
     <Fact>
     Public Sub AResultThatFailsIsKeptInTheHistoryAndPollingGoesOn()
         ' Chart number 100901 has no 名簿 row, so reading the patient fails.
-        PutResult(W, "J6-chart-number.XML", "20261215101100000100", "MEDSV_100101", "MEDSV_100901")
+        PutResult(W, "chart-number.XML", "20261215101100000100", "MEDSV_100101", "MEDSV_100901")
         Assert.Empty(Poll(Sub(F) CloseIt(F)))
         Assert.True(File.Exists(Path.Combine(W, "RES", "OQSsiquc01res-山田　太郎_20261215101100000100.XML")))
         ' The timer goes on to the next result.
-        Dim NEXTRES = PutResult(W, "J5-new-person.XML", "20261215101200000100")
+        Dim NEXTRES = PutResult(W, "new-person.XML", "20261215101200000100")
         Dim SEEN = Answer(Sub() WaitFor(Function() Not File.Exists(NEXTRES), 5), Sub(F) CType(F, RETFM).KEY_END.PerformClick())
         Assert.IsType(Of RETFM)(SEEN.Single())
     End Sub
@@ -67,7 +67,7 @@ Public Class ResultTests
     Public Sub TheChartNumberInTheResultOpensThePatientAndChangeWritesTheCheckedRows()
         ' A birth date the host database holds with dashes.
         Sql("UPDATE 名簿 SET 生年月日 = '1980-04-05' WHERE 患者番号 = 1001")
-        PutResult(W, "J6-chart-number.XML", "20261215100100000100")
+        PutResult(W, "chart-number.XML", "20261215100100000100")
         Dim ROWS As New List(Of String)
         Poll(Sub(F)
                  Dim G = CType(F, GRAFM)
@@ -94,7 +94,7 @@ Public Class ResultTests
     Public Sub EachMatchingStepFindsItsPatientAndStampsReception()
         Dim TODAY = Now.ToString("yyyy/MM/dd")
         ' 1: the current card matches; nothing differs, so the summary shows.
-        PutResult(W, "J6-current-card.XML", "20261215100200000100")
+        PutResult(W, "current-card.XML", "20261215100200000100")
         Dim SUMMARY As Boolean = False
         Poll(Sub(F)
                  SUMMARY = CType(F, GRAFM).PANELB.Visible
@@ -103,12 +103,12 @@ Public Class ResultTests
         Assert.True(SUMMARY)
         Assert.StartsWith(TODAY, Sql("SELECT 受付日時 FROM 名簿 WHERE 患者番号 = 1001")(0))
         ' 2: another card of the patient matches and becomes current.
-        PutResult(W, "J6-other-card.XML", "20261215100300000100")
+        PutResult(W, "other-card.XML", "20261215100300000100")
         Assert.Single(Poll(Sub(F) CloseIt(F)).OfType(Of GRAFM))
         Assert.Equal({"100201"}, Sql("SELECT カルテ番号 FROM 名簿 WHERE 患者番号 = 1002"))
         Assert.StartsWith(TODAY, Sql("SELECT 受付日時 FROM 名簿 WHERE 患者番号 = 1002")(0))
         ' 3: name, birth date and sex alone: a new card, made current, its page added to 傷病名.
-        PutResult(W, "J6-new-card.XML", "20261215100400000100")
+        PutResult(W, "new-card.XML", "20261215100400000100")
         Assert.Single(Poll(Sub(F) CloseIt(F)).OfType(Of GRAFM))
         Assert.StartsWith("* 複数保険登録しました。", Forms.ACFM.PT_ERRSTR.Text)
         Assert.Equal({"06130013|７|６５|02|外科|2 無題"}, Sql("SELECT 保険者番号 + '|' + 保険記号 + '|' + 保険番号 + '|' + 市町村 + '|' + 受診科 + '|' + 見出し FROM 保険 WHERE カルテ番号 = 100302"))
@@ -119,7 +119,7 @@ Public Class ResultTests
 
     <Fact>
     Public Sub SeveralPeopleOnOneCardAreListedAndTheChosenOneIsAskedFor()
-        Dim RESULT = PutResult(W, "J7-twins.XML", "20261215100500000100")
+        Dim RESULT = PutResult(W, "twins.XML", "20261215100500000100")
         Dim ROWS As New List(Of String)
         Poll(Sub(F)
                  Dim T = CType(F, FUTAGO)
@@ -143,10 +143,10 @@ Public Class ResultTests
                          MESSAGES.Add(CType(F, ERRSB).PT_ERRSTR.Text)
                          CloseIt(F)
                      End Sub
-        Dim RESULT = PutResult(W, "J8-error.XML", "20261215100600000100")
+        Dim RESULT = PutResult(W, "error.XML", "20261215100600000100")
         Poll(HANDLE)
         Assert.False(File.Exists(RESULT))
-        PutResult(W, "J8-error.XML", "20261215100700000100", "<ErrorMessage></ErrorMessage>", "<ErrorMessage>EQ9999 障害が発生しました</ErrorMessage>")
+        PutResult(W, "error.XML", "20261215100700000100", "<ErrorMessage></ErrorMessage>", "<ErrorMessage>EQ9999 障害が発生しました</ErrorMessage>")
         Poll(HANDLE)
         Assert.Equal({"照会対象の資格情報がありません", "EQ9999 障害が発生しました"}, MESSAGES)
     End Sub
@@ -158,11 +158,11 @@ Public Class ResultTests
                          If TypeOf F Is ERRFM Then MARKS.Add(CType(F, ERRFM).ARULB2.Text) Else MARKS.Add(BoxText(F))
                          CloseIt(F)
                      End Sub
-        PutResult(W, "J8-invalid.XML", "20261215100800000100")
+        PutResult(W, "invalid.XML", "20261215100800000100")
         Poll(HANDLE)
         Assert.Equal({" × 無効"}, MARKS)
         MARKS.Clear()
-        PutResult(W, "J8-not-registered.XML", "20261215100900000100")
+        PutResult(W, "not-registered.XML", "20261215100900000100")
         Poll(HANDLE)
         Assert.Equal(" ？ システムに資格情報が登録されてません", MARKS(0))
         Assert.Contains("打ち間違いがないか", MARKS(1))
@@ -173,7 +173,7 @@ Public Class ResultTests
     Public Sub AMyNumberCardResultAsksForTheConsentedDocumentsOverTheSetMonths()
         HOSPFM.YAKU_MUN = 6
         Try
-            PutResult(W, "J9-mynumber.XML", "20261215101000000100")
+            PutResult(W, "mynumber.XML", "20261215101000000100")
             Poll(Sub(F) CloseIt(F))
             Dim REQS = Directory.GetFiles(Path.Combine(W, "REQ")).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N).ToList()
             Assert.Equal(2, REQS.Count)

@@ -1,4 +1,4 @@
-''' <summary>J1 and J3 through the built exe, as the start command runs it.</summary>
+''' <summary>Start-up and the toolbar through the built exe, as the start command runs it.</summary>
 Public Class StartTests
 
     Private Const SQL As String = "SQL=Data Source=localhost,1|User ID=sa|Password=sa|Encrypt=False|Pooling=False|AttachDbFilename=;"

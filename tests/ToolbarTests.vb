@@ -1,4 +1,4 @@
-''' <summary>The toolbar (TOPFM) in this process: J3, J4, J10, J11 and J14.</summary>
+''' <summary>The toolbar (TOPFM) in this process: first request, error files, 更新, 設定 and the inspection mode.</summary>
 Public Class ToolbarTests
 
     <Fact>

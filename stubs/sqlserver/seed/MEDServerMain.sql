@@ -1,5 +1,5 @@
 -- Seed for the SQL Server stand-in (stubs/sqlserver). The host's main database: the tables and columns the toolbar reads and writes, the key
--- Record_Key (encrypted by both passwords the code opens it with) and a few people to try J5-J9.
+-- Record_Key (encrypted by both passwords the code opens it with) and a few people to try the results against.
 CREATE TABLE 名簿 (患者番号 INT PRIMARY KEY, 保険枚数 INT, カルテ番号 INT, 患者ＩＤ NVARCHAR(20), 氏名 NVARCHAR(40),
   フリガナ NVARCHAR(40), 生年月日 NVARCHAR(10), 性別 NVARCHAR(10), 郵便 VARBINARY(256), 住所１ VARBINARY(256),
   住所２ VARBINARY(256), 住所３ VARBINARY(256), 住所４ VARBINARY(256), 電話 VARBINARY(256), 携帯 VARBINARY(256),
@@ -26,13 +26,13 @@ ALTER SYMMETRIC KEY Record_Key ADD ENCRYPTION BY PASSWORD = '<RECORD-KEY-PASSWOR
 DECLARE @k UNIQUEIDENTIFIER;
 SET @k = Key_GUID('Record_Key');
 
--- 1001: the current card 100101 matches (J6, first step).
+-- 1001: the current card 100101 matches (first matching step).
 INSERT INTO 名簿 (患者番号, 保険枚数, カルテ番号, 患者ＩＤ, 氏名, フリガナ, 生年月日, 性別, 郵便, 住所１, 住所２, 電話)
   VALUES (1001, 1, 100101, '1001', N'山田　太郎', N'ヤマダ　タロウ', '1980/04/05', N'1 男性',
   EncryptByKey(@k, N'100-0001'), EncryptByKey(@k, N'東京都千代田区'), EncryptByKey(@k, N'千代田１－１'), EncryptByKey(@k, N'03-0000-0001'));
 INSERT INTO 保険 (患者番号, カルテ番号, 種別１, 使用人, 負担割合, 最大負担, 保険者番号, 保険記号, 保険番号, 市町村, 予備, 被保険者, 有効期限, 資格取得, 受診科, 見出し, 本人家族, 負担)
   VALUES (1001, 100101, N'1 社国', N'1 本人', N'3', N'同額', '06123456', N'ＡＢ', N'１２３', '01', '', N'山田　太郎', '', '2020/04/01', N'内科', N'1 無題', N'2 本外', 30);
--- 1002: the result's card 100201 is not the current 100202 (J6, second step).
+-- 1002: the result's card 100201 is not the current 100202 (second matching step).
 INSERT INTO 名簿 (患者番号, 保険枚数, カルテ番号, 患者ＩＤ, 氏名, フリガナ, 生年月日, 性別, 郵便, 住所１, 住所２)
   VALUES (1002, 2, 100202, '1002', N'佐藤　花子', N'サトウ　ハナコ', '1975/11/20', N'2 女性',
   EncryptByKey(@k, N'160-0022'), EncryptByKey(@k, N'東京都新宿区'), EncryptByKey(@k, N'新宿２－２'));
@@ -40,7 +40,7 @@ INSERT INTO 保険 (患者番号, カルテ番号, 種別１, 使用人, 保険�
   VALUES (1002, 100201, N'3 後期', N'1 本人', '39131015', N'', N'１２３４５', '', N'内科', N'1 無題', N'2 本外');
 INSERT INTO 保険 (患者番号, カルテ番号, 種別１, 使用人, 保険者番号, 保険記号, 保険番号, 市町村, 受診科, 見出し, 本人家族)
   VALUES (1002, 100202, N'1 社国', N'1 本人', '01130012', N'１２', N'３４', '', N'内科', N'2 無題', N'2 本外');
--- 1003: no card matches, name, birth date and sex do (J6, third step: a new card 100302).
+-- 1003: no card matches, name, birth date and sex do (third matching step: a new card 100302).
 INSERT INTO 名簿 (患者番号, 保険枚数, カルテ番号, 患者ＩＤ, 氏名, フリガナ, 生年月日, 性別, 郵便, 住所１, 住所２)
   VALUES (1003, 1, 100301, '1003', N'鈴木　一郎', N'スズキ　イチロウ', '1950/01/15', N'1 男性',
   EncryptByKey(@k, N'530-0001'), EncryptByKey(@k, N'大阪府大阪市北区'), EncryptByKey(@k, N'梅田３－３'));
