@@ -102,30 +102,30 @@ Public Class FUTAGO
     End Sub
 
     Private Sub KEY_OK_Click(sender As Object, e As EventArgs) Handles KEY_OK.Click
-        Dim upname As String = "H"
+        Dim HO1SYU As String = "H"
         ' With no rows, CurrentCell is Nothing.
         ACFM.KD_EDABAN.Text = BGRD(2, BGRD.CurrentCell.RowIndex).Value
-        Dim fkbuf As String = ""
+        Dim CONSFLG As String = ""
         ' Blank or non-numeric FLG_KIN gives Val 0, so it is sent as "0".
         If Val(ACFM.FLG_KIN.Text) = 1 Then
-            fkbuf = "1"
+            CONSFLG = "1"
         Else
-            fkbuf = "0"
+            CONSFLG = "0"
         End If
-        Dim KANJN As String
+        Dim KIGO As String
         Dim KBAN As String
         Dim BCD As String
-        Dim FKN As String = ""
-        Dim CCB As String = ""
-        Dim ACT As String
+        Dim DEY00 As String = ""
+        Dim DEY01 As String = ""
+        Dim EDABAN As String
         BCD = ACFM.KD_BCOD.Text
         BCD = Replace(BCD, "*", " ")
         ' Saved in narrow form, although shown wide above.
-        KANJN = StrConv(ACFM.KD_KIGOCB.Text, vbNarrow, 0)
+        KIGO = StrConv(ACFM.KD_KIGOCB.Text, vbNarrow, 0)
         KBAN = StrConv(ACFM.KD_KIGOBAN.Text, vbNarrow, 0)
-        ACT = ACFM.KD_EDABAN.Text
+        EDABAN = ACFM.KD_EDABAN.Text
 
-        BUF = ACFM.XML_FIL_SAVE("双子", 0, BCD, KANJN, KBAN, ACT, ACFM.TX_BASDEY.Text, fkbuf, upname, FKN, CCB)
+        BUF = ACFM.XML_FIL_SAVE("双子", 0, BCD, KIGO, KBAN, EDABAN, ACFM.TX_BASDEY.Text, CONSFLG, HO1SYU, DEY00, DEY01)
         System.Threading.Thread.Sleep(1000)
         Me.Close()
     End Sub

@@ -517,7 +517,7 @@ Public Class GRAFM
     Private Sub HEN_SAVE_MEIBO(ByVal STAIL As String)
 
 
-        Dim XX As Boolean = False
+        Dim COLADD As Boolean = False
         Dim SQLSTR As String       '   ＳＱＬ文字列
 
 
@@ -532,38 +532,38 @@ Public Class GRAFM
         ' removing or reordering a row there changes which column each checkbox updates.
         If CType(PGRD(3, 0).Value, Boolean) Then
             SQLSTR = SQLSTR & ",氏名 = N'" & SQL_STR(PGRD(2, 0).Value) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(PGRD(3, 1).Value, Boolean) Then
             SQLSTR = SQLSTR & ",フリガナ = N'" & SQL_STR(PGRD(2, 1).Value) & "'"
-            XX = True
+            COLADD = True
         End If
 
         ' Birth date and sex are written from the raw ACFM text, not from the grid. The grid holds
         ' the formatted date and the sex with "性" removed.
         If CType(PGRD(3, 2).Value, Boolean) Then
             SQLSTR = SQLSTR & ",生年月日 = N'" & SQL_STR(ACFM.TX_BASDEY.Text) & "'"
-            XX = True
+            COLADD = True
         End If
 
         If CType(PGRD(3, 3).Value, Boolean) Then
             SQLSTR = SQLSTR & ",性別 = N'" & SQL_STR(ACFM.TX_OMCB.Text) & "'"
-            XX = True
+            COLADD = True
         End If
 
         ' Postal code and both address lines are stored encrypted with the key opened at the start
         ' of this batch. They must stay between OPEN and CLOSE SYMMETRIC KEY.
         If CType(PGRD(3, 4).Value, Boolean) Then
             SQLSTR = SQLSTR & ",郵便 = EncryptByKey(@kGuid, N'" & SQL_STR(PGRD(2, 4).Value) & "')"
-            XX = True
+            COLADD = True
         End If
         If CType(PGRD(3, 5).Value, Boolean) Then
             SQLSTR = SQLSTR & ",住所１ = EncryptByKey(@kGuid, N'" & SQL_STR(PGRD(2, 5).Value) & "')"
-            XX = True
+            COLADD = True
         End If
         If CType(PGRD(3, 6).Value, Boolean) Then
             SQLSTR = SQLSTR & ",住所２ = EncryptByKey(@kGuid, N'" & SQL_STR(PGRD(2, 6).Value) & "')"
-            XX = True
+            COLADD = True
         End If
 
         ' Every SET fragment starts with a comma, so the first one leaves " SET,". This turns it
@@ -576,7 +576,7 @@ Public Class GRAFM
 
         ' If no box is checked, the text would read "UPDATE 名簿 SET WHERE ...". It is sent only
         ' when at least one column was added.
-        If XX = True Then
+        If COLADD = True Then
             BUF = ACFM.AC_SAVE_MOTOAC_SQL(SQLSTR, "*")
         End If
 
@@ -585,7 +585,7 @@ Public Class GRAFM
     Private Sub HEN_SAVE_HOKEN(ByVal STAIL As String)
 
         '   一般の更新
-        Dim XX As Boolean = False
+        Dim COLADD As Boolean = False
         Dim SQLSTR As String       '   ＳＱＬ文字列
 
         SQLSTR = "UPDATE 保険 SET"
@@ -596,19 +596,19 @@ Public Class GRAFM
             ' Turns the displayed "･" back into the stored "*", undoing the Replace done for
             ' display in HIKAKU_HOKEN.
             SQLSTR = SQLSTR & ",保険者番号 = N'" & SQL_STR(CType(HGRD(2, 0).Value, String).Replace("･", "*")) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 1).Value, Boolean) Then
             SQLSTR = SQLSTR & ",保険記号 = N'" & SQL_STR(HGRD(2, 1).Value) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 2).Value, Boolean) Then
             SQLSTR = SQLSTR & ",保険番号 = N'" & SQL_STR(HGRD(2, 2).Value) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 3).Value, Boolean) Then
             SQLSTR = SQLSTR & ",市町村 = N'" & SQL_STR(HGRD(2, 3).Value) & "'"
-            XX = True
+            COLADD = True
         End If
         ' Row 5 shows a combined string: the code plus the last two characters of the 使用人 code in
         ' brackets. Both underlying columns are therefore taken from the ACFM fields, not the
@@ -616,7 +616,7 @@ Public Class GRAFM
         If CType(HGRD(3, 5).Value, Boolean) Then
             SQLSTR = SQLSTR & ",使用人 = N'" & SQL_STR(ACFM.KD_HOCB3.Text) & "'"
             SQLSTR = SQLSTR & ",本人家族 = N'" & SQL_STR(ACFM.KD_HOCB4.Text) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 6).Value, Boolean) Then
             SQLSTR = SQLSTR & ",負担割合 = N'" & SQL_STR(HGRD(2, 6).Value) & "'"
@@ -624,38 +624,38 @@ Public Class GRAFM
             ' read gives 0.
             SQLSTR = SQLSTR & ",負担 = " & CInt(Val(ACFM.KD_WARI.Text)) * 10
             SQLSTR = SQLSTR & ",給付 = N'" & SQL_STR(ACFM.WARI9TX.Text) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 7).Value, Boolean) Then
             SQLSTR = SQLSTR & ",最大負担 = N'" & SQL_STR(HGRD(2, 7).Value) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 8).Value, Boolean) Then
             SQLSTR = SQLSTR & ",前期取得 = N'" & SQL_STR(ACFM.KD_HODEY03.Text) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 9).Value, Boolean) Then
             SQLSTR = SQLSTR & ",前期期限 = N'" & SQL_STR(ACFM.KD_HODEY02.Text) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 10).Value, Boolean) Then
             SQLSTR = SQLSTR & ",被保険者 = N'" & SQL_STR(HGRD(2, 10).Value) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 11).Value, Boolean) Then
             SQLSTR = SQLSTR & ",資格取得 = N'" & SQL_STR(ACFM.KD_HODEY01.Text) & "'"
-            XX = True
+            COLADD = True
         End If
         If CType(HGRD(3, 12).Value, Boolean) Then
             SQLSTR = SQLSTR & ",有効期限 = N'" & SQL_STR(ACFM.KD_HODEY00.Text) & "'"
-            XX = True
+            COLADD = True
         End If
 
         SQLSTR = SQLSTR.Replace(" SET,", " SET ")
 
         SQLSTR = SQLSTR & " WHERE カルテ番号 = " & TOPFM.PMC_KART_ID
 
-        If XX = True Then
+        If COLADD = True Then
             BUF = ACFM.AC_SAVE_MOTOAC_SQL(SQLSTR, "*")
         End If
 

@@ -175,20 +175,20 @@ Public Class TOPFM
     End Sub
 
     Private Sub KEY_UPDATE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KEY_UPDATE.Click
-        Dim knshu As Integer
+        Dim REQKAS As Integer
         Dim seqpath As String
         Dim seqdir() As String
 
         Timer1.Enabled = True
         LOAD_CHK_FILE()
-        knshu = 0
+        REQKAS = 0
         seqpath = OQS_LUT_REQ
         seqdir = System.IO.Directory.GetFiles(seqpath, "*req_*.XML", System.IO.SearchOption.TopDirectoryOnly)
         For Each FNAME As String In seqdir
-            knshu = knshu + 1
+            REQKAS = REQKAS + 1
         Next
         ' DoEvents lets MSGFM paint before Sleep blocks the UI thread for 2 seconds.
-        If knshu >= 1 Then
+        If REQKAS >= 1 Then
             MSGFM.Show()
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(2000)

@@ -591,8 +591,8 @@ RTN:
     End Function
 
     '■ディレクトリの存在をチェックする
-    Public Function FILEARU_DIR(ByVal FILENAME As String) As Boolean
-        Return System.IO.Directory.Exists(FILENAME)
+    Public Function FILEARU_DIR(ByVal DIRNAME As String) As Boolean
+        Return System.IO.Directory.Exists(DIRNAME)
     End Function
 
 
