@@ -523,7 +523,7 @@ VBERR2:
 
 
     ''' <summary>
-    ''' CONFING_INI_LOAD
+    ''' CONFIG_INI_LOAD
     ''' </summary>
     ''' <param name="FILNAME">.iniファイル</param>
     Private Sub CONFIG_INI_LOAD(ByVal FILNAME As String)
