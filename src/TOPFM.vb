@@ -198,7 +198,6 @@ Public Class TOPFM
     End Sub
 
     Private Sub LOAD_CHK_FILE()
-        Dim XMLFCHK As Boolean = False
         Dim XMLERRFILE As String = ""
 
         TOKULST_KAS = 0
@@ -641,7 +640,6 @@ L0:
     ''' "OQSsiquc01res-X_ABC.XML".
     ''' </summary>
     Public Sub NAME_HEN(ByVal STAIL As String, ByVal MNAME As String, ByVal HNAME As String)
-        Dim CHK As Integer
         Dim HENMEI As String = "OQSsiquc01res"
         Dim CCNM As Integer
         Dim TXNM As String
