@@ -18,8 +18,8 @@ Public Class RETFM
         Me.LB_HO1.Text = StrConv(ACFM.KD_KIGOCB.Text, VbStrConv.Wide, 0)
         Me.LB_HO2.Text = StrConv(ACFM.KD_KIGOBAN.Text, VbStrConv.Wide, 0)
         Me.LB_HO3.Text = ACFM.KD_EDABAN.Text
-        Dim SYB As String = TOSI_KASU(ACFM.TX_BASDEY.Text, ACFM.PT_DEY.Text, "簡易")
-        Me.LB_BSDEY.Text = FormatDEY(ACFM.TX_BASDEY.Text, "gggg ee年 MM月 dd日") & " ( " & SYB & " )"
+        Dim TOSI_STR As String = TOSI_KASU(ACFM.TX_BASDEY.Text, ACFM.PT_DEY.Text, "簡易")
+        Me.LB_BSDEY.Text = FormatDEY(ACFM.TX_BASDEY.Text, "gggg ee年 MM月 dd日") & " ( " & TOSI_STR & " )"
 
         ' Only the third character is shown; " (裏面)" is added when both sex fields match.
         Me.LB_OMCB.Text = Mid(ACFM.TX_OMCB.Text, 3, 1)

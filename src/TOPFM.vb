@@ -377,8 +377,7 @@ Public Class TOPFM
                         ' The "MEDSV_" prefix is removed before Val. Example: "MEDSV_123401"
                         ' becomes 123401. Non-numeric text gives 0, which means no chart was
                         ' given.
-                        Dim T As String = Replace(ACFM.TX_KART.Text, "MEDSV_", "")
-                        PMC_KART_ID = Val(T)
+                        PMC_KART_ID = Val(Replace(ACFM.TX_KART.Text, "MEDSV_", ""))
                         HOKEN_CRT = ACFM.PT_RETOK.Text
 
                         HOKEN_COD = Val(HOKEN_CRT)
